@@ -102,7 +102,7 @@ Partial Public Class frmDiagram
                 underline = False
                 Nodo.DashStyle = Drawing2D.DashStyle.Solid
                 Nodo.DrawWidth = 1
-                Nodo.Shadow.Style = ShadowStyle.RightBottom
+                Nodo.Shadow.Style = Lassalle.Flow.ShadowStyle.RightBottom
                 ' The colours are packed ARGB values. Each node kind gets its own fill, with
                 ' black-style outline and text shared across kinds.
                 Nodo.FillColor = Color.FromArgb(-2894893)
@@ -117,17 +117,17 @@ Partial Public Class frmDiagram
                 If bold = False And italic = True And strikeout = False And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic)
                 If bold = False And italic = False And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Strikeout)
                 If bold = False And italic = False And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Underline)
-                If bold = True And italic = True And strikeout = False And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic)
-                If bold = True And italic = False And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Strikeout)
-                If bold = True And italic = False And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Underline)
-                If bold = False And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic + FontStyle.Strikeout)
-                If bold = False And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic + FontStyle.Underline)
-                If bold = False And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Underline + FontStyle.Strikeout)
-                If bold = True And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic + FontStyle.Strikeout)
-                If bold = True And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic + FontStyle.Underline)
-                If bold = True And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Underline + FontStyle.Strikeout)
-                If bold = False And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic + FontStyle.Underline + FontStyle.Strikeout)
-                If bold = True And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic + FontStyle.Underline + FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = False And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic)
+                If bold = True And italic = False And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Strikeout)
+                If bold = True And italic = False And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Underline)
+                If bold = False And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Strikeout)
+                If bold = False And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Underline)
+                If bold = False And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Underline Or FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
+                If bold = True And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Underline Or FontStyle.Strikeout)
+                If bold = False And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                 Nodo.Selected = True
             End If
         End If
@@ -216,7 +216,7 @@ Partial Public Class frmDiagram
                 underline = False
                 Nodo.DashStyle = Drawing2D.DashStyle.Solid
                 Nodo.DrawWidth = 1
-                Nodo.Shadow.Style = ShadowStyle.None
+                Nodo.Shadow.Style = Lassalle.Flow.ShadowStyle.None
                 Nodo.FillColor = Color.FromArgb(-5570646)
                 Nodo.DrawColor = Color.FromArgb(-16777216)
                 Nodo.TextColor = Color.FromArgb(-16777216)
@@ -226,17 +226,17 @@ Partial Public Class frmDiagram
                 If bold = False And italic = True And strikeout = False And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic)
                 If bold = False And italic = False And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Strikeout)
                 If bold = False And italic = False And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Underline)
-                If bold = True And italic = True And strikeout = False And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic)
-                If bold = True And italic = False And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Strikeout)
-                If bold = True And italic = False And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Underline)
-                If bold = False And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic + FontStyle.Strikeout)
-                If bold = False And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic + FontStyle.Underline)
-                If bold = False And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Underline + FontStyle.Strikeout)
-                If bold = True And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic + FontStyle.Strikeout)
-                If bold = True And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic + FontStyle.Underline)
-                If bold = True And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Underline + FontStyle.Strikeout)
-                If bold = False And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic + FontStyle.Underline + FontStyle.Strikeout)
-                If bold = True And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic + FontStyle.Underline + FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = False And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic)
+                If bold = True And italic = False And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Strikeout)
+                If bold = True And italic = False And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Underline)
+                If bold = False And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Strikeout)
+                If bold = False And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Underline)
+                If bold = False And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Underline Or FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
+                If bold = True And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Underline Or FontStyle.Strikeout)
+                If bold = False And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                 Nodo.Selected = True
             End If
         End If
@@ -285,7 +285,7 @@ Partial Public Class frmDiagram
                 underline = False
                 Nodo.DashStyle = Drawing2D.DashStyle.Solid
                 Nodo.DrawWidth = 1
-                Nodo.Shadow.Style = ShadowStyle.None
+                Nodo.Shadow.Style = Lassalle.Flow.ShadowStyle.None
                 Nodo.FillColor = Color.FromArgb(-5581313)
                 Nodo.DrawColor = Color.FromArgb(-16777216)
                 Nodo.TextColor = Color.FromArgb(-16777216)
@@ -295,17 +295,17 @@ Partial Public Class frmDiagram
                 If bold = False And italic = True And strikeout = False And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic)
                 If bold = False And italic = False And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Strikeout)
                 If bold = False And italic = False And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Underline)
-                If bold = True And italic = True And strikeout = False And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic)
-                If bold = True And italic = False And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Strikeout)
-                If bold = True And italic = False And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Underline)
-                If bold = False And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic + FontStyle.Strikeout)
-                If bold = False And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic + FontStyle.Underline)
-                If bold = False And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Underline + FontStyle.Strikeout)
-                If bold = True And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic + FontStyle.Strikeout)
-                If bold = True And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic + FontStyle.Underline)
-                If bold = True And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Underline + FontStyle.Strikeout)
-                If bold = False And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic + FontStyle.Underline + FontStyle.Strikeout)
-                If bold = True And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold + FontStyle.Italic + FontStyle.Underline + FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = False And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic)
+                If bold = True And italic = False And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Strikeout)
+                If bold = True And italic = False And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Underline)
+                If bold = False And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Strikeout)
+                If bold = False And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Underline)
+                If bold = False And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Underline Or FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = True And underline = False Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = False And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
+                If bold = True And italic = False And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Underline Or FontStyle.Strikeout)
+                If bold = False And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
+                If bold = True And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                 Nodo.Selected = True
             End If
         End If

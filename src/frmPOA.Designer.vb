@@ -610,7 +610,7 @@ Partial Class frmPOA
         Me.tbCalculations.Size = New System.Drawing.Size(789, 25)
         Me.tbCalculations.TabIndex = 58
         Me.tbCalculations.Text = "ToolStrip1"
-        Me.tbCalculations.Visible = False
+        Me.tbCalculations.Visible = True
         '
         'tbbNew
         '
@@ -925,7 +925,7 @@ Partial Class frmPOA
         Me.ssModel.Size = New System.Drawing.Size(789, 22)
         Me.ssModel.TabIndex = 63
         Me.ssModel.Text = "StatusStrip1"
-        Me.ssModel.Visible = False
+        Me.ssModel.Visible = True
         '
         'lbl3
         '
