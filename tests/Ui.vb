@@ -1,0 +1,79 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the program as a user would: its modal dialogs are answered from a timer that ticks
+''' inside their modal loop, and toolbar buttons are clicked through the tool strip's own click path.
+''' </summary>
+Friend Module Ui
+
+    Public Sub Answer(Of T As Form)(ByVal action As Action(Of T))
+        AnswerWhen(Function(f) TypeOf f Is T, Sub(f) action(CType(f, T)))
+    End Sub
+
+    Public Sub AnswerWhen(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    If f.Visible AndAlso match(f) Then
+                        timer.Stop()
+                        timer.Dispose()
+                        action(f)
+                        Return
+                    End If
+                Next
+            End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Moves the mouse onto the tool strip button, presses and releases it there.</summary>
+    Public Sub Click(ByVal item As ToolStripItem)
+        Dim center As New Point(item.Bounds.X + item.Bounds.Width \ 2, item.Bounds.Y + item.Bounds.Height \ 2)
+        Mouse(item.Owner, "OnMouseMove", MouseButtons.None, center)
+        Mouse(item.Owner, "OnMouseDown", MouseButtons.Left, center)
+        Mouse(item.Owner, "OnMouseUp", MouseButtons.Left, center)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Raises one mouse event on a control at a point of its client area.</summary>
+    Public Sub Mouse(ByVal target As Control, ByVal handler As String, ByVal button As MouseButtons, ByVal at As Point, Optional ByVal clicks As Integer = 1)
+        Dim method As MethodInfo = GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(MouseEventArgs)}, Nothing)
+        method.Invoke(target, New Object() {New MouseEventArgs(button, clicks, at.X, at.Y, 0)})
+    End Sub
+
+    Public Function MainWindow() As frmPOA
+        Dim main As New frmPOA
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>File > New diagram, answering its dialog with a type ("cd", "fd" or "sc") and a name.</summary>
+    Public Function NewDiagram(ByVal main As frmPOA, ByVal type As String, ByVal name As String) As frmDiagram
+        Answer(Of dlgNewDiagram)(
+            Sub(d)
+                If type = "sc" Then
+                    d.TabControl1.SelectedIndex = 1
+                    d.txtDiaNewNameSC.Text = name
+                Else
+                    d.txtDiaNewNameFD.Text = name
+                    d.chkContextDiagram.Checked = (type = "cd")
+                End If
+                d.btnDiaNewOk.PerformClick()
+            End Sub)
+        main.mnuDiaNewMdi.PerformClick()
+        Application.DoEvents()
+        Return CType(main.ActiveMdiChild, frmDiagram)
+    End Function
+
+    ''' <summary>Closes the main window and its diagrams without the save question.</summary>
+    Public Sub Shut(ByVal main As frmPOA)
+        For Each child As Form In main.MdiChildren
+            CType(child, frmDiagram).AddFlow1.SetChangedFlag(False)
+        Next
+        main.Dispose()
+        Application.DoEvents()
+    End Sub
+End Module
