@@ -43,6 +43,41 @@ Friend Module Ui
         method.Invoke(target, New Object() {New MouseEventArgs(button, clicks, at.X, at.Y, 0)})
     End Sub
 
+    Public Sub ClickAt(ByVal target As Control, ByVal at As Point, Optional ByVal button As MouseButtons = MouseButtons.Left)
+        Mouse(target, "OnMouseDown", button, at)
+        Mouse(target, "OnMouseUp", button, at)
+        Application.DoEvents()
+    End Sub
+
+    Public Sub DragFromTo(ByVal target As Control, ByVal from As Point, ByVal [to] As Point)
+        Mouse(target, "OnMouseDown", MouseButtons.Left, from)
+        Mouse(target, "OnMouseMove", MouseButtons.Left, [to])
+        Mouse(target, "OnMouseUp", MouseButtons.Left, [to])
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>With the process tool chosen, a click on the canvas answered with a name.</summary>
+    Public Function AddProcess(ByVal child As frmDiagram, ByVal at As Point, ByVal name As String) As Lassalle.Flow.Node
+        If Not child.mnuDrawProcess.Checked Then child.mnuDrawProcess.PerformClick()
+        Answer(Of dlgChangeNodeProp)(Sub(d)
+                                          d.txtField2.Text = name
+                                          d.btnChNodePropOk.PerformClick()
+                                      End Sub)
+        ClickAt(child.AddFlow1, at)
+        Return CType(child.AddFlow1.SelectedItem, Lassalle.Flow.Node)
+    End Function
+
+    ''' <summary>With the flow tool chosen, a drag from one node to another answered with a name.</summary>
+    Public Function AddFlow(ByVal child As frmDiagram, ByVal from As Point, ByVal [to] As Point, ByVal name As String) As Lassalle.Flow.Link
+        If Not child.mnuDrawFlowDefault.Checked Then child.mnuDrawFlowDefault.PerformClick()
+        Answer(Of dlgSpecificationFlow)(Sub(d)
+                                             d.txtField1.Text = name
+                                             d.btnChNodePropOk.PerformClick()
+                                         End Sub)
+        DragFromTo(child.AddFlow1, from, [to])
+        Return TryCast(child.AddFlow1.SelectedItem, Lassalle.Flow.Link)
+    End Function
+
     Public Function MainWindow() As frmPOA
         Dim main As New frmPOA
         main.Show()
