@@ -26,6 +26,7 @@ Namespace Lassalle.Flow
         ''' <summary>Removes every node, and with them every link.</summary>
         Public Sub Clear()
             m_Flow.ItemList.Clear()
+            m_Flow.Layers.Clear()
             m_Flow.Selection.Clear()
             m_Flow.SelectedItem = Nothing
             m_Flow.Touch()
@@ -77,6 +78,8 @@ Namespace Lassalle.Flow
         Private Const HandleSize As Single = 6
 
         Friend ReadOnly ItemList As New List(Of Item)
+        ''' <summary>The items in drawing order, bottom first; ZOrder is the place here.</summary>
+        Friend ReadOnly Layers As New List(Of Item)
         Friend ReadOnly Selection As New List(Of Item)
         Private m_SelectedItem As Item
         Private m_IsChanged As Boolean
@@ -195,6 +198,7 @@ Namespace Lassalle.Flow
         Friend Sub AddItem(ByVal itm As Item)
             itm.Flow = Me
             ItemList.Add(itm)
+            Layers.Add(itm)
             Touch()
         End Sub
 
@@ -229,6 +233,7 @@ Namespace Lassalle.Flow
 
         Private Sub Remove(ByVal itm As Item)
             If Not ItemList.Remove(itm) Then Return
+            Layers.Remove(itm)
             Selection.Remove(itm)
             Dim nd As Node = TryCast(itm, Node)
             If nd IsNot Nothing Then
@@ -311,7 +316,7 @@ Namespace Lassalle.Flow
 
         ''' <summary>Draws every item that is not hidden, in drawing order; printing uses it too.</summary>
         Friend Sub DrawItems(ByVal g As Graphics)
-            For Each itm As Item In ItemList
+            For Each itm As Item In Layers
                 If itm.Hidden Then Continue For
                 If TypeOf itm Is Node Then DrawNode(g, CType(itm, Node)) Else DrawLink(g, CType(itm, Link))
             Next
@@ -439,8 +444,8 @@ Namespace Lassalle.Flow
 
         ''' <summary>The topmost visible, selectable item under the point.</summary>
         Private Function HitTest(ByVal p As PointF) As Item
-            For i As Integer = ItemList.Count - 1 To 0 Step -1
-                Dim itm As Item = ItemList(i)
+            For i As Integer = Layers.Count - 1 To 0 Step -1
+                Dim itm As Item = Layers(i)
                 If itm.Hidden OrElse Not itm.Selectable Then Continue For
                 Dim nd As Node = TryCast(itm, Node)
                 If nd IsNot Nothing Then

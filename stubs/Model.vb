@@ -199,12 +199,12 @@ Namespace Lassalle.Flow
         Public Property ZOrder() As Integer
             Get
                 If Flow Is Nothing Then Return 0
-                Return Flow.ItemList.IndexOf(Me)
+                Return Flow.Layers.IndexOf(Me)
             End Get
             Set(ByVal value As Integer)
                 If Flow Is Nothing Then Return
-                Flow.ItemList.Remove(Me)
-                Flow.ItemList.Insert(Math.Max(0, Math.Min(value, Flow.ItemList.Count)), Me)
+                Flow.Layers.Remove(Me)
+                Flow.Layers.Insert(Math.Max(0, Math.Min(value, Flow.Layers.Count)), Me)
                 Touch()
             End Set
         End Property

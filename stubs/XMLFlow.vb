@@ -52,6 +52,7 @@ Namespace Lassalle.XMLFlow
                 Write(writer, "FontStyle", CInt(itm.Font.Style))
                 Write(writer, "Hidden", itm.Hidden)
                 Write(writer, "Selectable", itm.Selectable)
+                Write(writer, "ZOrder", itm.ZOrder)
                 writer.WriteElementString("Text", itm.Text)
                 writer.WriteEndElement()
             Next
@@ -119,6 +120,10 @@ Namespace Lassalle.XMLFlow
             For Each itm As Item In items
                 flow.AddItem(itm)
             Next
+            Dim layers As New List(Of Item)(items)
+            layers.Sort(Function(a, b) Int(elements(items.IndexOf(a)), "ZOrder").CompareTo(Int(elements(items.IndexOf(b)), "ZOrder")))
+            flow.Layers.RemoveRange(flow.Layers.Count - layers.Count, layers.Count)
+            flow.Layers.AddRange(layers)
         End Sub
 
         Private Shared Sub Write(ByVal writer As XmlTextWriter, ByVal name As String, ByVal value As Object)

@@ -136,30 +136,4 @@ Public Class MainWindowTests
         Assert.Equal("", browser.ReturnPath)
     End Sub
 
-    Private Shared Function FindControl(Of T As Control)(ByVal parent As Control) As T
-        For Each c As Control In parent.Controls
-            If TypeOf c Is T Then Return CType(c, T)
-            Dim inner As T = FindControl(Of T)(c)
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
-    End Function
-
-    Private Shared Function AllTexts(ByVal parent As Control) As List(Of String)
-        Dim texts As New List(Of String)
-        For Each c As Control In parent.Controls
-            texts.Add(c.Text)
-            texts.AddRange(AllTexts(c))
-        Next
-        Return texts
-    End Function
-
-    Private Shared Function ButtonWithText(ByVal parent As Control, ByVal text As String) As Button
-        For Each c As Control In parent.Controls
-            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text Then Return CType(c, Button)
-            Dim inner As Button = ButtonWithText(c, text)
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
-    End Function
 End Class

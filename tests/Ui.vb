@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Reflection
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -111,4 +112,58 @@ Friend Module Ui
         main.Dispose()
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Answers the next message box with the button of that text.</summary>
+    Public Sub AnswerMessageBox(ByVal button As String)
+        AnswerWhen(Function(f) ButtonWithText(f, button) IsNot Nothing AndAlso f.Text = "Save the changes", Sub(f) ButtonWithText(f, button).PerformClick())
+    End Sub
+
+    ''' <summary>File > Open (or the main toolbar's button 1), answering the file dialog with a path.</summary>
+    Public Function OpenDiagram(ByVal main As frmPOA, ByVal path As String) As frmDiagram
+        AnswerWhen(Function(f) ButtonWithText(f, "Open") IsNot Nothing,
+                   Sub(f)
+                       For Each box As ComboBox In AllControls(f).OfType(Of ComboBox)()
+                           If box.DropDownStyle = ComboBoxStyle.DropDown Then box.Text = path
+                       Next
+                       ButtonWithText(f, "Open").PerformClick()
+                   End Sub)
+        Click(main.tbCalculations.Items(1))
+        Return CType(main.ActiveMdiChild, frmDiagram)
+    End Function
+
+    Public Function AllControls(ByVal parent As Control) As List(Of Control)
+        Dim all As New List(Of Control)
+        For Each c As Control In parent.Controls
+            all.Add(c)
+            all.AddRange(AllControls(c))
+        Next
+        Return all
+    End Function
+
+    Public Function FindControl(Of T As Control)(ByVal parent As Control) As T
+        For Each c As Control In parent.Controls
+            If TypeOf c Is T Then Return CType(c, T)
+            Dim inner As T = FindControl(Of T)(c)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    Public Function AllTexts(ByVal parent As Control) As List(Of String)
+        Dim texts As New List(Of String)
+        For Each c As Control In parent.Controls
+            texts.Add(c.Text)
+            texts.AddRange(AllTexts(c))
+        Next
+        Return texts
+    End Function
+
+    Public Function ButtonWithText(ByVal parent As Control, ByVal text As String) As Button
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text Then Return CType(c, Button)
+            Dim inner As Button = ButtonWithText(c, text)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
 End Module
