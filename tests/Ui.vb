@@ -9,11 +9,12 @@ Imports System.Reflection
 ''' </summary>
 Friend Module Ui
 
-    Public Sub Answer(Of T As Form)(ByVal action As Action(Of T))
-        AnswerWhen(Function(f) TypeOf f Is T, Sub(f) action(CType(f, T)))
-    End Sub
+    ''' <summary>Answers the next shown dialog of type T; the timer is returned so an answer that is not needed can be stopped.</summary>
+    Public Function Answer(Of T As Form)(ByVal action As Action(Of T)) As Timer
+        Return AnswerWhen(Function(f) TypeOf f Is T, Sub(f) action(CType(f, T)))
+    End Function
 
-    Public Sub AnswerWhen(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form))
+    Public Function AnswerWhen(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form)) As Timer
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
@@ -27,7 +28,8 @@ Friend Module Ui
                 Next
             End Sub
         timer.Start()
-    End Sub
+        Return timer
+    End Function
 
     ''' <summary>Moves the mouse onto the tool strip button, presses and releases it there.</summary>
     Public Sub Click(ByVal item As ToolStripItem)
@@ -60,22 +62,24 @@ Friend Module Ui
     ''' <summary>With the process tool chosen, a click on the canvas answered with a name.</summary>
     Public Function AddProcess(ByVal child As frmDiagram, ByVal at As Point, ByVal name As String) As Lassalle.Flow.Node
         If Not child.mnuDrawProcess.Checked Then child.mnuDrawProcess.PerformClick()
-        Answer(Of dlgChangeNodeProp)(Sub(d)
-                                          d.txtField2.Text = name
-                                          d.btnChNodePropOk.PerformClick()
-                                      End Sub)
+        Dim pending As Timer = Answer(Of dlgChangeNodeProp)(Sub(d)
+                                                                 d.txtField2.Text = name
+                                                                 d.btnChNodePropOk.PerformClick()
+                                                             End Sub)
         ClickAt(child.AddFlow1, at)
+        pending.Dispose()
         Return CType(child.AddFlow1.SelectedItem, Lassalle.Flow.Node)
     End Function
 
     ''' <summary>With the flow tool chosen, a drag from one node to another answered with a name.</summary>
     Public Function AddFlow(ByVal child As frmDiagram, ByVal from As Point, ByVal [to] As Point, ByVal name As String) As Lassalle.Flow.Link
         If Not child.mnuDrawFlowDefault.Checked Then child.mnuDrawFlowDefault.PerformClick()
-        Answer(Of dlgSpecificationFlow)(Sub(d)
-                                             d.txtField1.Text = name
-                                             d.btnChNodePropOk.PerformClick()
-                                         End Sub)
+        Dim pending As Timer = Answer(Of dlgSpecificationFlow)(Sub(d)
+                                                                    d.txtField1.Text = name
+                                                                    d.btnChNodePropOk.PerformClick()
+                                                                End Sub)
         DragFromTo(child.AddFlow1, from, [to])
+        pending.Dispose()
         Return TryCast(child.AddFlow1.SelectedItem, Lassalle.Flow.Link)
     End Function
 
