@@ -34,7 +34,10 @@ Namespace Lassalle.PrnFlow
             End Using
         End Sub
 
-        ''' <summary>Draws the diagram inside the margins, shrunk to fit when it is larger.</summary>
+        ''' <summary>
+        ''' Draws the diagram inside the margins, shrunk to fit when it is larger. It is drawn on a bitmap
+        ''' at three times the page's resolution first: Mono's printer graphics misplace and clip text.
+        ''' </summary>
         Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
             Dim extent As New SizeF(1, 1)
             For Each nd As Node In m_Flow.Nodes
@@ -43,9 +46,13 @@ Namespace Lassalle.PrnFlow
             Next
             Dim bounds As Rectangle = e.MarginBounds
             Dim scale As Single = Math.Min(1, Math.Min(bounds.Width / extent.Width, bounds.Height / extent.Height))
-            e.Graphics.TranslateTransform(bounds.X, bounds.Y)
-            e.Graphics.ScaleTransform(scale, scale)
-            m_Flow.DrawItems(e.Graphics)
+            Using picture As New Bitmap(CInt(extent.Width * 3), CInt(extent.Height * 3)), g As Graphics = Graphics.FromImage(picture)
+                g.Clear(Color.White)
+                g.ScaleTransform(3, 3)
+                g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+                m_Flow.DrawItems(g)
+                e.Graphics.DrawImage(picture, New RectangleF(bounds.X, bounds.Y, extent.Width * scale, extent.Height * scale))
+            End Using
             e.HasMorePages = False
         End Sub
     End Class
