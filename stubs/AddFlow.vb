@@ -40,18 +40,6 @@ Namespace Lassalle.Flow
             Return result
         End Function
 
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return List().Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As Node
-            Get
-                Return List()(index)
-            End Get
-        End Property
-
         Public Function GetEnumerator() As IEnumerator(Of Node) Implements IEnumerable(Of Node).GetEnumerator
             Return List().GetEnumerator()
         End Function

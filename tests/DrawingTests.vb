@@ -143,21 +143,9 @@ Public Class DrawingTests
 
     <Fact>
     Public Sub Transition_GetsConditionAndActionLabelsInThatOrder()
-        Dim chart As frmDiagram = NewDiagram(main, "sc", "States")
-        For Each at As Point In {New Point(40, 40), New Point(240, 40)}
-            Answer(Of dlgSpecificationState)(Sub(d) d.btnChNodePropOk.PerformClick())
-            If Not chart.mnuDrawState.Checked Then chart.mnuDrawState.PerformClick()
-            ClickAt(chart.AddFlow1, at)
-        Next
-        Answer(Of dlgSpecificationTransition)(Sub(d)
-                                                  d.txtField2.Text = "x > 0"
-                                                  d.txtField3.Text = "go"
-                                                  d.btnChNodePropOk.PerformClick()
-                                              End Sub)
-        Click(chart.tbrMain.Items(15))
-        DragFromTo(chart.AddFlow1, New Point(100, 70), New Point(300, 70))
-        Dim transition As Link = Assert.IsType(Of Link)(chart.AddFlow1.SelectedItem)
-        Assert.Equal({"c: x > 0", "a: go"}, transition.Children.ConvertAll(Function(n) n.Text))
+        Dim transition As Link = Nothing
+        StateChart(main, transition)
+        Assert.Equal({"c: x", "a: y"}, transition.Children.ConvertAll(Function(n) n.Text))
     End Sub
 
     <Fact>

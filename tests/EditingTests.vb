@@ -20,29 +20,6 @@ Public Class EditingTests
         Return child
     End Function
 
-    ''' <summary>A state chart with states 1 and 2 and the transition "c: x", "a: y" between them.</summary>
-    Private Function StateChart(ByRef transition As Link) As frmDiagram
-        Dim chart As frmDiagram = NewDiagram(main, "sc", "Chart")
-        For Each at As Point In {New Point(40, 40), New Point(240, 40)}
-            Answer(Of dlgSpecificationState)(Sub(d)
-                                                 d.txtField2.Text = "Waiting"
-                                                 d.btnChNodePropOk.PerformClick()
-                                             End Sub)
-            If Not chart.mnuDrawState.Checked Then chart.mnuDrawState.PerformClick()
-            ClickAt(chart.AddFlow1, at)
-        Next
-        Answer(Of dlgSpecificationTransition)(Sub(d)
-                                                  d.txtField2.Text = "x"
-                                                  d.txtField3.Text = "y"
-                                                  d.btnChNodePropOk.PerformClick()
-                                              End Sub)
-        chart.mnuDrawTransition.PerformClick()
-        DragFromTo(chart.AddFlow1, New Point(100, 70), New Point(300, 70))
-        transition = CType(chart.AddFlow1.SelectedItem, Link)
-        chart.mnuDefaultMode.PerformClick()
-        Return chart
-    End Function
-
     <Fact>
     Public Sub Specification_ReopensEachElementsDialogWithItsPartsAndWritesTheAnswerBack()
         Dim context As frmDiagram = NewDiagram(main, "cd", "Context")
@@ -92,7 +69,7 @@ Public Class EditingTests
         Assert.Equal("goods", flow.Children(0).Text)
 
         Dim transition As Link = Nothing
-        Dim chart As frmDiagram = StateChart(transition)
+        Dim chart As frmDiagram = StateChart(main, transition)
         ClickAt(chart.AddFlow1, New Point(60, 50))
         Answer(Of dlgSpecificationState)(Sub(d)
                                              shown = d.txtField1.Text & "/" & d.txtField2.Text
@@ -151,7 +128,7 @@ Public Class EditingTests
         Assert.Equal(Drawing2D.DashStyle.Solid, flow.DashStyle)
 
         Dim transition As Link = Nothing
-        Dim chart As frmDiagram = StateChart(transition)
+        Dim chart As frmDiagram = StateChart(main, transition)
         ClickAt(chart.AddFlow1, Point.Round(transition.Points(0)) + New Size(40, 0))
         Answer(Of dlgStyleLink)(Sub(d)
                                     d.lblTextColor.BackColor = Color.Green

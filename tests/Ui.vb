@@ -108,6 +108,29 @@ Friend Module Ui
         Return CType(main.ActiveMdiChild, frmDiagram)
     End Function
 
+    ''' <summary>A state chart with states 1 and 2 and the transition "c: x", "a: y" between them.</summary>
+    Public Function StateChart(ByVal main As frmPOA, ByRef transition As Lassalle.Flow.Link) As frmDiagram
+        Dim chart As frmDiagram = NewDiagram(main, "sc", "Chart")
+        For Each at As Point In {New Point(40, 40), New Point(240, 40)}
+            Answer(Of dlgSpecificationState)(Sub(d)
+                                                 d.txtField2.Text = "Waiting"
+                                                 d.btnChNodePropOk.PerformClick()
+                                             End Sub)
+            If Not chart.mnuDrawState.Checked Then chart.mnuDrawState.PerformClick()
+            ClickAt(chart.AddFlow1, at)
+        Next
+        Answer(Of dlgSpecificationTransition)(Sub(d)
+                                                  d.txtField2.Text = "x"
+                                                  d.txtField3.Text = "y"
+                                                  d.btnChNodePropOk.PerformClick()
+                                              End Sub)
+        chart.mnuDrawTransition.PerformClick()
+        DragFromTo(chart.AddFlow1, New Point(100, 70), New Point(300, 70))
+        transition = CType(chart.AddFlow1.SelectedItem, Lassalle.Flow.Link)
+        chart.mnuDefaultMode.PerformClick()
+        Return chart
+    End Function
+
     ''' <summary>Closes the main window and its diagrams without the save question.</summary>
     Public Sub Shut(ByVal main As frmPOA)
         For Each child As Form In main.MdiChildren
