@@ -168,29 +168,14 @@ Friend Module Ui
     End Function
 
     Public Function FindControl(Of T As Control)(ByVal parent As Control) As T
-        For Each c As Control In parent.Controls
-            If TypeOf c Is T Then Return CType(c, T)
-            Dim inner As T = FindControl(Of T)(c)
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
+        Return AllControls(parent).OfType(Of T)().FirstOrDefault()
     End Function
 
     Public Function AllTexts(ByVal parent As Control) As List(Of String)
-        Dim texts As New List(Of String)
-        For Each c As Control In parent.Controls
-            texts.Add(c.Text)
-            texts.AddRange(AllTexts(c))
-        Next
-        Return texts
+        Return AllControls(parent).ConvertAll(Function(c) c.Text)
     End Function
 
     Public Function ButtonWithText(ByVal parent As Control, ByVal text As String) As Button
-        For Each c As Control In parent.Controls
-            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text Then Return CType(c, Button)
-            Dim inner As Button = ButtonWithText(c, text)
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
+        Return AllControls(parent).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = text)
     End Function
 End Module
