@@ -413,7 +413,7 @@ Partial Public Class frmDiagram
                 ' In "sc", picking the first label removes the second from the selection. Picking
                 ' any other label always removes the first.
                 If ThisLink.Children.Item(0) Is AddFlow1.SelectedItem Then
-                    If DiaTypek Is "sc" Then ThisLink.Children.Item(1).Selected = False
+                    If DiaTypek = "sc" Then ThisLink.Children.Item(1).Selected = False
                 Else
                     ThisLink.Children.Item(0).Selected = False
                 End If

@@ -360,7 +360,7 @@ Namespace Lassalle.Flow
             For i As Integer = 0 To areas.Count - 1
                 Dim part As String = If(i < parts.Length, parts(i), "")
                 Dim h As Single = r.Bottom - top
-                If i < areas.Count - 1 Then h = Math.Min(h, g.MeasureString(If(part = "", " ", part), nd.Font, CInt(r.Width)).Height + 6)
+                If i < areas.Count - 1 Then h = Math.Min(h, g.MeasureString(If(part = "", " ", part), nd.Font, New SizeF(r.Width - If(areas(i).Alignment = Alignment.SoftlyInside, 6, 0), r.Height)).Height + 6)
                 DrawText(g, part, nd.Font, areas(i).TextColor, New RectangleF(r.X, top, r.Width, h), areas(i).Alignment)
                 top += h
                 If areas(i).Line AndAlso i < areas.Count - 1 Then
@@ -430,11 +430,11 @@ Namespace Lassalle.Flow
             Return New PointF((p.X - AutoScrollPosition.X) / m_Zoom.X, (p.Y - AutoScrollPosition.Y) / m_Zoom.Y)
         End Function
 
-        ''' <summary>The topmost visible, selectable item under the point.</summary>
+        ''' <summary>The topmost selectable item under the point; a hidden node can be hit, a hidden link not.</summary>
         Private Function HitTest(ByVal p As PointF) As Item
             For i As Integer = Layers.Count - 1 To 0 Step -1
                 Dim itm As Item = Layers(i)
-                If itm.Hidden OrElse Not itm.Selectable Then Continue For
+                If (itm.Hidden AndAlso TypeOf itm Is Link) OrElse Not itm.Selectable Then Continue For
                 Dim nd As Node = TryCast(itm, Node)
                 If nd IsNot Nothing Then
                     If nd.Rect.Contains(p) Then Return nd

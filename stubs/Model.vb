@@ -84,7 +84,7 @@ Namespace Lassalle.Flow
                 Return m_Style
             End Get
             Set(ByVal value As ShapeStyle)
-                m_Style = value : Touch()
+                If Not Equals(m_Style, value) Then m_Style = value : Touch()
             End Set
         End Property
     End Class
@@ -99,7 +99,7 @@ Namespace Lassalle.Flow
                 Return m_Style
             End Get
             Set(ByVal value As ShadowStyle)
-                m_Style = value : Touch()
+                If Not Equals(m_Style, value) Then m_Style = value : Touch()
             End Set
         End Property
 
@@ -108,7 +108,7 @@ Namespace Lassalle.Flow
                 Return m_Color
             End Get
             Set(ByVal value As Color)
-                m_Color = value : Touch()
+                If Not Equals(m_Color, value) Then m_Color = value : Touch()
             End Set
         End Property
     End Class
@@ -123,7 +123,7 @@ Namespace Lassalle.Flow
                 Return m_RoundedCorner
             End Get
             Set(ByVal value As Boolean)
-                m_RoundedCorner = value : Touch()
+                If Not Equals(m_RoundedCorner, value) Then m_RoundedCorner = value : Touch()
             End Set
         End Property
 
@@ -132,7 +132,7 @@ Namespace Lassalle.Flow
                 Return m_OrthogonalDynamic
             End Get
             Set(ByVal value As Boolean)
-                m_OrthogonalDynamic = value : Touch()
+                If Not Equals(m_OrthogonalDynamic, value) Then m_OrthogonalDynamic = value : Touch()
             End Set
         End Property
     End Class
@@ -146,7 +146,7 @@ Namespace Lassalle.Flow
                 Return m_Filled
             End Get
             Set(ByVal value As Boolean)
-                m_Filled = value : Touch()
+                If Not Equals(m_Filled, value) Then m_Filled = value : Touch()
             End Set
         End Property
     End Class
@@ -182,7 +182,7 @@ Namespace Lassalle.Flow
                 Return m_Selectable
             End Get
             Set(ByVal value As Boolean)
-                m_Selectable = value : Touch()
+                If Not Equals(m_Selectable, value) Then m_Selectable = value : Touch()
             End Set
         End Property
 
@@ -191,7 +191,7 @@ Namespace Lassalle.Flow
                 Return m_Hidden
             End Get
             Set(ByVal value As Boolean)
-                m_Hidden = value : Touch()
+                If Not Equals(m_Hidden, value) Then m_Hidden = value : Touch()
             End Set
         End Property
 
@@ -214,7 +214,7 @@ Namespace Lassalle.Flow
                 Return m_DrawColor
             End Get
             Set(ByVal value As Color)
-                m_DrawColor = value : Touch()
+                If Not Equals(m_DrawColor, value) Then m_DrawColor = value : Touch()
             End Set
         End Property
 
@@ -223,7 +223,7 @@ Namespace Lassalle.Flow
                 Return m_TextColor
             End Get
             Set(ByVal value As Color)
-                m_TextColor = value : Touch()
+                If Not Equals(m_TextColor, value) Then m_TextColor = value : Touch()
             End Set
         End Property
 
@@ -232,7 +232,7 @@ Namespace Lassalle.Flow
                 Return m_DrawWidth
             End Get
             Set(ByVal value As Integer)
-                m_DrawWidth = value : Touch()
+                If Not Equals(m_DrawWidth, value) Then m_DrawWidth = value : Touch()
             End Set
         End Property
 
@@ -241,7 +241,7 @@ Namespace Lassalle.Flow
                 Return m_DashStyle
             End Get
             Set(ByVal value As DashStyle)
-                m_DashStyle = value : Touch()
+                If Not Equals(m_DashStyle, value) Then m_DashStyle = value : Touch()
             End Set
         End Property
 
@@ -250,7 +250,7 @@ Namespace Lassalle.Flow
                 Return m_Font
             End Get
             Set(ByVal value As Font)
-                m_Font = value : Touch()
+                If Not Equals(m_Font, value) Then m_Font = value : Touch()
             End Set
         End Property
 
@@ -259,7 +259,7 @@ Namespace Lassalle.Flow
                 Return m_Text
             End Get
             Set(ByVal value As String)
-                m_Text = If(value, "") : Touch()
+                If m_Text <> If(value, "") Then m_Text = If(value, "") : Touch()
             End Set
         End Property
     End Class
@@ -303,7 +303,7 @@ Namespace Lassalle.Flow
                 Return m_Rect
             End Get
             Set(ByVal value As RectangleF)
-                m_Rect = value : Touch()
+                If Not Equals(m_Rect, value) Then m_Rect = value : Touch()
             End Set
         End Property
 
@@ -330,7 +330,7 @@ Namespace Lassalle.Flow
                 Return m_FillColor
             End Get
             Set(ByVal value As Color)
-                m_FillColor = value : Touch()
+                If Not Equals(m_FillColor, value) Then m_FillColor = value : Touch()
             End Set
         End Property
 
@@ -339,7 +339,7 @@ Namespace Lassalle.Flow
                 Return m_Alignment
             End Get
             Set(ByVal value As Alignment)
-                m_Alignment = value : Touch()
+                If Not Equals(m_Alignment, value) Then m_Alignment = value : Touch()
             End Set
         End Property
 
@@ -348,7 +348,7 @@ Namespace Lassalle.Flow
                 Return m_ImageIndex
             End Get
             Set(ByVal value As Integer)
-                m_ImageIndex = value : Touch()
+                If Not Equals(m_ImageIndex, value) Then m_ImageIndex = value : Touch()
             End Set
         End Property
 
@@ -358,7 +358,7 @@ Namespace Lassalle.Flow
                 Return m_InteriorIndex
             End Get
             Set(ByVal value As Integer)
-                m_InteriorIndex = value : Touch()
+                If Not Equals(m_InteriorIndex, value) Then m_InteriorIndex = value : Touch()
             End Set
         End Property
 
@@ -367,7 +367,7 @@ Namespace Lassalle.Flow
                 Return m_InLinkable
             End Get
             Set(ByVal value As Boolean)
-                m_InLinkable = value : Touch()
+                If Not Equals(m_InLinkable, value) Then m_InLinkable = value : Touch()
             End Set
         End Property
 
@@ -376,7 +376,7 @@ Namespace Lassalle.Flow
                 Return m_OutLinkable
             End Get
             Set(ByVal value As Boolean)
-                m_OutLinkable = value : Touch()
+                If Not Equals(m_OutLinkable, value) Then m_OutLinkable = value : Touch()
             End Set
         End Property
 
@@ -385,7 +385,7 @@ Namespace Lassalle.Flow
                 Return m_LabelEdit
             End Get
             Set(ByVal value As Boolean)
-                m_LabelEdit = value : Touch()
+                If Not Equals(m_LabelEdit, value) Then m_LabelEdit = value : Touch()
             End Set
         End Property
 
@@ -394,7 +394,7 @@ Namespace Lassalle.Flow
                 Return m_XSizeable
             End Get
             Set(ByVal value As Boolean)
-                m_XSizeable = value : Touch()
+                If Not Equals(m_XSizeable, value) Then m_XSizeable = value : Touch()
             End Set
         End Property
 
@@ -403,7 +403,7 @@ Namespace Lassalle.Flow
                 Return m_YSizeable
             End Get
             Set(ByVal value As Boolean)
-                m_YSizeable = value : Touch()
+                If Not Equals(m_YSizeable, value) Then m_YSizeable = value : Touch()
             End Set
         End Property
 
@@ -412,7 +412,7 @@ Namespace Lassalle.Flow
                 Return m_AttachmentStyle
             End Get
             Set(ByVal value As AttachmentStyle)
-                m_AttachmentStyle = value : Touch()
+                If Not Equals(m_AttachmentStyle, value) Then m_AttachmentStyle = value : Touch()
             End Set
         End Property
 
@@ -477,7 +477,7 @@ Namespace Lassalle.Flow
                 Return m_Org
             End Get
             Set(ByVal value As Node)
-                m_Org = value : Touch()
+                If Not Equals(m_Org, value) Then m_Org = value : Touch()
             End Set
         End Property
 
@@ -486,7 +486,7 @@ Namespace Lassalle.Flow
                 Return m_Dst
             End Get
             Set(ByVal value As Node)
-                m_Dst = value : Touch()
+                If Not Equals(m_Dst, value) Then m_Dst = value : Touch()
             End Set
         End Property
 
@@ -495,7 +495,7 @@ Namespace Lassalle.Flow
                 Return m_Jump
             End Get
             Set(ByVal value As Jump)
-                m_Jump = value : Touch()
+                If Not Equals(m_Jump, value) Then m_Jump = value : Touch()
             End Set
         End Property
 

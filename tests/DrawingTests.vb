@@ -73,6 +73,16 @@ Public Class DrawingTests
         AddProcess(flowDiagram, New Point(240, 40), "Two")
         Assert.StartsWith("3" & vbCrLf, AddProcess(flowDiagram, New Point(440, 40), "Three").Text)
         Assert.Equal(1, CType(flowDiagram.AddFlow1.SelectedItem, Node).InteriorIndex)
+        Answer(Of dlgChangeNodeProp)(Sub(d)
+                                         d.txtField2.Text = "Receive order"
+                                         d.txtField3.Text = "by mail"
+                                         d.btnChNodePropOk.PerformClick()
+                                     End Sub)
+        ClickAt(flowDiagram.AddFlow1, New Point(640, 40))
+        Dim described As Node = CType(flowDiagram.AddFlow1.SelectedItem, Node)
+        Assert.Equal(2, described.InteriorIndex)
+        Dim bands As List(Of Integer) = LinesDown(flowDiagram.AddFlow1, described)
+        Assert.True(bands(2) - bands(1) >= 2 * described.Font.Height, String.Join(",", bands))
 
         Dim chart As frmDiagram = NewDiagram(main, "sc", "States")
         Dim proposals As New List(Of String)
@@ -90,6 +100,19 @@ Public Class DrawingTests
         Assert.Equal(New RectangleF(240, 40, 129, 65), state.Rect)
         Assert.Equal(3, state.InteriorIndex)
     End Sub
+
+    ''' <summary>Where the canvas draws the node's border and band lines, going down inside its left edge.</summary>
+    Private Shared Function LinesDown(ByVal canvas As AddFlow, ByVal nd As Node) As List(Of Integer)
+        Dim lines As New List(Of Integer)
+        Using picture As New Bitmap(CInt(nd.Rect.Right) + 8, CInt(nd.Rect.Bottom) + 8)
+            canvas.DrawToBitmap(picture, New Rectangle(Point.Empty, picture.Size))
+            For y As Integer = CInt(nd.Rect.Y) - 2 To CInt(nd.Rect.Bottom) + 2
+                Dim dark As Boolean = picture.GetPixel(CInt(nd.Rect.X) + 8, y).G < 150
+                If dark AndAlso (lines.Count = 0 OrElse lines(lines.Count - 1) < y - 1) Then lines.Add(y)
+            Next
+        End Using
+        Return lines
+    End Function
 
     ''' <summary>A 17 by 17 node centred on the click from a toolbar tool.</summary>
     Private Shared Function Connector(ByVal child As frmDiagram, ByVal tool As Integer, ByVal at As Point) As Node

@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.IO
 Imports Lassalle.Flow
 
@@ -9,7 +10,7 @@ Public Class FileTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Shut(main)
-        For Each name As String In {"SaveTest", "CloseTest", "AskTest", "DeleteTest"}
+        For Each name As String In {"SaveTest", "CloseTest", "AskTest", "DeleteTest", "Chart"}
             File.Delete(PathOf(name))
         Next
     End Sub
@@ -50,11 +51,24 @@ Public Class FileTests
         Dim opened As frmDiagram = OpenDiagram(main, PathOf("SaveTest"))
         Assert.NotSame(child, opened)
         Assert.Equal("fd", opened.DiaTypek)
+        Assert.False(opened.AddFlow1.IsChanged)
         Assert.False(opened.tbrMain.Items(11).Available)
         Assert.Equal(Describe(child.AddFlow1), Describe(opened.AddFlow1))
         Dim first As String = File.ReadAllText(PathOf("SaveTest"))
         opened.SaveDiagramToolStripMenuItem.PerformClick()
         Assert.Equal(first, File.ReadAllText(PathOf("SaveTest")))
+    End Sub
+
+    <Fact>
+    Public Sub Open_AStateChart_PickingTheConditionLabelLeavesOutTheActionLabel()
+        Dim transition As Link = Nothing
+        StateChart(main, transition).SaveDiagramToolStripMenuItem.PerformClick()
+        Dim opened As frmDiagram = OpenDiagram(main, PathOf("Chart"))
+        Dim labels As List(Of Node) = opened.AddFlow1.Items.OfType(Of Link)().Single().Children
+        opened.mnuSelectAll.PerformClick()
+        ClickAt(opened.AddFlow1, Point.Round(labels(0).Rect.Location) + New Size(48, 8))
+        Assert.True(labels(0).Selected And labels(0).Parent.Selected)
+        Assert.False(labels(1).Selected)
     End Sub
 
     <Fact>

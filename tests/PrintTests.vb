@@ -60,7 +60,8 @@ Public Class PrintTests
     End Sub
 
     <Fact>
-    Public Sub Print_YieldsAPdfPageShowingTheDiagram()
+    Public Sub Print_AfterAPreview_YieldsAPdfPageShowingTheDiagram()
+        Preview()
         Dim before As String() = Existing()
         PrintOk()
         Dim size As String = Nothing
@@ -83,8 +84,8 @@ Public Class PrintTests
         Assert.True(numbers(0) > numbers(1), size)
     End Sub
 
-    <Fact>
-    Public Sub PrintPreview_ShowsThePageWithTheDiagram()
+    ''' <summary>File > Print Preview; gives the pages the preview dialog's document prints.</summary>
+    Private Function Preview() As PreviewPageInfo()
         Dim pages As PreviewPageInfo() = Nothing
         Answer(Of PrintPreviewDialog)(Sub(d)
                                           Dim controller As New PreviewPrintController
@@ -94,18 +95,50 @@ Public Class PrintTests
                                           d.Close()
                                       End Sub)
         child.mnuPrintPreview.PerformClick()
-        Assert.True(Ink(CType(Assert.Single(pages).Image, Bitmap), Color.FromArgb(-5570646)) > 100)
+        Return pages
+    End Function
+
+    <Fact>
+    Public Sub PrintPreview_ShowsThePageWithTheWholeDiagramBordersIncluded()
+        Dim page As Bitmap = CType(Assert.Single(Preview()).Image, Bitmap)
+        Dim fill As Color = Color.FromArgb(-5570646)
+        Assert.True(Ink(page, fill) > 100)
+        Dim right As Point, bottom As Point
+        For x As Integer = 0 To page.Width - 1
+            For y As Integer = 0 To page.Height - 1
+                If Not Near(page.GetPixel(x, y), fill) Then Continue For
+                If x > right.X Then right = New Point(x, y)
+                If y > bottom.Y Then bottom = New Point(x, y)
+            Next
+        Next
+        Assert.True(EndsInBorder(page, right, New Size(1, 0)))
+        Assert.True(EndsInBorder(page, bottom, New Size(0, 1)))
     End Sub
+
+    ''' <summary>Whether the last pixel that is not white, going on from a fill pixel, is the grey of a border rather than cut-off fill.</summary>
+    Private Shared Function EndsInBorder(ByVal page As Bitmap, ByVal at As Point, ByVal [step] As Size) As Boolean
+        Dim last As Color = page.GetPixel(at.X, at.Y)
+        Do
+            at += [step]
+            Dim c As Color = page.GetPixel(at.X, at.Y)
+            If c.ToArgb() = Color.White.ToArgb() Then Exit Do
+            last = c
+        Loop
+        Return last.R = last.G AndAlso last.G = last.B
+    End Function
 
     ''' <summary>How many pixels of the page have about the process fill colour.</summary>
     Private Shared Function Ink(ByVal page As Bitmap, ByVal fill As Color) As Integer
         Dim count As Integer = 0
         For x As Integer = 0 To page.Width - 1
             For y As Integer = 0 To page.Height - 1
-                Dim c As Color = page.GetPixel(x, y)
-                If Math.Abs(CInt(c.R) - fill.R) + Math.Abs(CInt(c.G) - fill.G) + Math.Abs(CInt(c.B) - fill.B) < 30 Then count += 1
+                If Near(page.GetPixel(x, y), fill) Then count += 1
             Next
         Next
         Return count
+    End Function
+
+    Private Shared Function Near(ByVal c As Color, ByVal fill As Color) As Boolean
+        Return Math.Abs(CInt(c.R) - fill.R) + Math.Abs(CInt(c.G) - fill.G) + Math.Abs(CInt(c.B) - fill.B) < 30
     End Function
 End Class
