@@ -360,7 +360,7 @@ Namespace Lassalle.Flow
             For i As Integer = 0 To areas.Count - 1
                 Dim part As String = If(i < parts.Length, parts(i), "")
                 Dim h As Single = r.Bottom - top
-                If i < areas.Count - 1 Then h = Math.Min(h, g.MeasureString(If(part = "", " ", part), nd.Font, New SizeF(r.Width - If(areas(i).Alignment = Alignment.SoftlyInside, 6, 0), r.Height)).Height + 6)
+                If i < areas.Count - 1 Then h = Math.Min(h, g.MeasureString(If(part = "", " ", part), nd.Font, New SizeF(r.Width - 2 * TextInset(areas(i).Alignment), r.Height)).Height + 6)
                 DrawText(g, part, nd.Font, areas(i).TextColor, New RectangleF(r.X, top, r.Width, h), areas(i).Alignment)
                 top += h
                 If areas(i).Line AndAlso i < areas.Count - 1 Then
@@ -376,10 +376,15 @@ Namespace Lassalle.Flow
             Using format As New StringFormat, brush As New SolidBrush(color)
                 format.Alignment = StringAlignment.Center
                 format.LineAlignment = If(alignment = Alignment.Middle, StringAlignment.Center, StringAlignment.Near)
-                If alignment = Alignment.SoftlyInside Then r.Inflate(-3, -3)
+                r.Inflate(-TextInset(alignment), -TextInset(alignment))
                 g.DrawString(text, font, brush, r, format)
             End Using
         End Sub
+
+        ''' <summary>How far inside its area on each side a text is drawn, and so measured.</summary>
+        Private Shared Function TextInset(ByVal alignment As Alignment) As Single
+            Return If(alignment = Alignment.SoftlyInside, 3, 0)
+        End Function
 
         Private Shared Sub DrawLink(ByVal g As Graphics, ByVal lnk As Link)
             Dim p As PointF() = lnk.Points

@@ -65,7 +65,7 @@ Public Class PrintTests
         Dim before As String() = Existing()
         PrintOk()
         Dim size As String = Nothing
-        Assert.True(Ink(NewPdf(before, size), Color.FromArgb(-5570646)) > 100)
+        Assert.True(Inked(NewPdf(before, size), Color.FromArgb(-5570646)).Count > 100)
     End Sub
 
     <Fact>
@@ -101,18 +101,10 @@ Public Class PrintTests
     <Fact>
     Public Sub PrintPreview_ShowsThePageWithTheWholeDiagramBordersIncluded()
         Dim page As Bitmap = CType(Assert.Single(Preview()).Image, Bitmap)
-        Dim fill As Color = Color.FromArgb(-5570646)
-        Assert.True(Ink(page, fill) > 100)
-        Dim right As Point, bottom As Point
-        For x As Integer = 0 To page.Width - 1
-            For y As Integer = 0 To page.Height - 1
-                If Not Near(page.GetPixel(x, y), fill) Then Continue For
-                If x > right.X Then right = New Point(x, y)
-                If y > bottom.Y Then bottom = New Point(x, y)
-            Next
-        Next
-        Assert.True(EndsInBorder(page, right, New Size(1, 0)))
-        Assert.True(EndsInBorder(page, bottom, New Size(0, 1)))
+        Dim ink As List(Of Point) = Inked(page, Color.FromArgb(-5570646))
+        Assert.True(ink.Count > 100)
+        Assert.True(EndsInBorder(page, ink.OrderByDescending(Function(p) p.X).First(), New Size(1, 0)))
+        Assert.True(EndsInBorder(page, ink.OrderByDescending(Function(p) p.Y).First(), New Size(0, 1)))
     End Sub
 
     ''' <summary>Whether the last pixel that is not white, going on from a fill pixel, is the grey of a border rather than cut-off fill.</summary>
@@ -127,18 +119,15 @@ Public Class PrintTests
         Return last.R = last.G AndAlso last.G = last.B
     End Function
 
-    ''' <summary>How many pixels of the page have about the process fill colour.</summary>
-    Private Shared Function Ink(ByVal page As Bitmap, ByVal fill As Color) As Integer
-        Dim count As Integer = 0
+    ''' <summary>The pixels of the page that have about the process fill colour, column by column from the left.</summary>
+    Private Shared Function Inked(ByVal page As Bitmap, ByVal fill As Color) As List(Of Point)
+        Dim found As New List(Of Point)
         For x As Integer = 0 To page.Width - 1
             For y As Integer = 0 To page.Height - 1
-                If Near(page.GetPixel(x, y), fill) Then count += 1
+                Dim c As Color = page.GetPixel(x, y)
+                If Math.Abs(CInt(c.R) - fill.R) + Math.Abs(CInt(c.G) - fill.G) + Math.Abs(CInt(c.B) - fill.B) < 30 Then found.Add(New Point(x, y))
             Next
         Next
-        Return count
-    End Function
-
-    Private Shared Function Near(ByVal c As Color, ByVal fill As Color) As Boolean
-        Return Math.Abs(CInt(c.R) - fill.R) + Math.Abs(CInt(c.G) - fill.G) + Math.Abs(CInt(c.B) - fill.B) < 30
+        Return found
     End Function
 End Class
