@@ -38,9 +38,9 @@ Public Class CanvasTests
 
     <Fact>
     Public Sub DraggingANode_MovesItTheFormSnapsItToTheGridAndItsFlowLabelFollows()
-        AddProcess(child, New Point(40, 40), "Check")
-        Dim second As Node = AddProcess(child, New Point(240, 40), "Ship")
-        Dim label As Node = AddFlow(child, New Point(80, 88), New Point(280, 88), "order data").Children(0)
+        Dim flow As Link = OrderFlow(child)
+        Dim second As Node = flow.Dst
+        Dim label As Node = flow.Children(0)
         child.mnuDefaultMode.PerformClick()
         Dim before As PointF = label.Location
         DragFromTo(canvas, New Point(280, 88), New Point(333, 121))
@@ -66,9 +66,8 @@ Public Class CanvasTests
 
     <Fact>
     Public Sub DeleteSelection_RemovesTheNodeWithItsLinksAndTheirLabels()
-        Dim first As Node = AddProcess(child, New Point(40, 40), "Check")
-        Dim second As Node = AddProcess(child, New Point(240, 40), "Ship")
-        Dim flow As Link = AddFlow(child, New Point(80, 88), New Point(280, 88), "order data")
+        Dim flow As Link = OrderFlow(child)
+        Dim first As Node = flow.Org, second As Node = flow.Dst
         Dim label As Node = flow.Children(0)
         child.mnuDefaultMode.PerformClick()
         ClickAt(canvas, New Point(80, 88))

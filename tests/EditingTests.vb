@@ -13,9 +13,7 @@ Public Class EditingTests
     ''' <summary>A flow diagram with processes 1 and 2 and the flow "order data" between them.</summary>
     Private Function FlowDiagram(ByRef flow As Link) As frmDiagram
         Dim child As frmDiagram = NewDiagram(main, "fd", "Edit")
-        AddProcess(child, New Point(40, 40), "Check")
-        AddProcess(child, New Point(240, 40), "Ship")
-        flow = AddFlow(child, New Point(80, 88), New Point(280, 88), "order data")
+        flow = OrderFlow(child)
         child.mnuDefaultMode.PerformClick()
         Return child
     End Function

@@ -22,9 +22,7 @@ Public Class FileTests
     Private Function Drawn(ByVal name As String) As frmDiagram
         File.Delete(PathOf(name))
         Dim child As frmDiagram = NewDiagram(main, "fd", name)
-        AddProcess(child, New Point(40, 40), "Check")
-        AddProcess(child, New Point(240, 40), "Ship")
-        AddFlow(child, New Point(80, 88), New Point(280, 88), "order data")
+        OrderFlow(child)
         Return child
     End Function
 

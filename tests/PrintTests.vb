@@ -12,9 +12,7 @@ Public Class PrintTests
     Private ReadOnly child As frmDiagram = NewDiagram(main, "fd", "Print")
 
     Public Sub New()
-        AddProcess(child, New Point(40, 40), "Check")
-        AddProcess(child, New Point(240, 40), "Ship")
-        AddFlow(child, New Point(80, 88), New Point(280, 88), "order data")
+        OrderFlow(child)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -71,6 +71,13 @@ Friend Module Ui
         Return CType(child.AddFlow1.SelectedItem, Lassalle.Flow.Node)
     End Function
 
+    ''' <summary>Processes "Check" and "Ship" joined by the flow "order data".</summary>
+    Public Function OrderFlow(ByVal child As frmDiagram) As Lassalle.Flow.Link
+        AddProcess(child, New Point(40, 40), "Check")
+        AddProcess(child, New Point(240, 40), "Ship")
+        Return AddFlow(child, New Point(80, 88), New Point(280, 88), "order data")
+    End Function
+
     ''' <summary>With the flow tool chosen, a drag from one node to another answered with a name.</summary>
     Public Function AddFlow(ByVal child As frmDiagram, ByVal from As Point, ByVal [to] As Point, ByVal name As String) As Lassalle.Flow.Link
         If Not child.mnuDrawFlowDefault.Checked Then child.mnuDrawFlowDefault.PerformClick()
