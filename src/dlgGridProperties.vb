@@ -41,6 +41,8 @@ Public Class dlgGridProperties
     End Sub
 
     Private Sub btnGridOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGridOk.Click
+        ' A size box without a number keeps the dialog open, with nothing changed.
+        If Not (IsNumeric(txtGridSizeX.Text) And IsNumeric(txtGridSizey.Text)) Then DialogResult = DialogResult.None : Return
 
         'Modify the Grid Properties only if it changed
         If Not Me.Grid.Draw = chkGridShow.Checked Then Me.Grid.Draw = chkGridShow.Checked
@@ -49,7 +51,7 @@ Public Class dlgGridProperties
         ' Load adds them.
         If Not Me.Grid.Style = cboGridStyle.SelectedIndex Then Me.Grid.Style = cboGridStyle.SelectedIndex
         If Not Me.Grid.Color.Equals(lblGridColor.BackColor) Then Me.Grid.Color = lblGridColor.BackColor
-        ' Size is always reassigned; CInt throws on empty or non-numeric text.
+        ' Size is always reassigned.
         Me.Grid.Size = New System.Drawing.Size(CInt(txtGridSizeX.Text), CInt(txtGridSizey.Text))
 
     End Sub

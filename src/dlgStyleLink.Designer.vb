@@ -104,6 +104,7 @@ Partial Class dlgStyleLink
         '
         'cboDashStyle
         '
+        Me.cboDashStyle.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboDashStyle.Location = New System.Drawing.Point(16, 104)
         Me.cboDashStyle.Name = "cboDashStyle"
         Me.cboDashStyle.Size = New System.Drawing.Size(112, 21)
@@ -127,6 +128,7 @@ Partial Class dlgStyleLink
         '
         'cboJump
         '
+        Me.cboJump.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboJump.Location = New System.Drawing.Point(16, 24)
         Me.cboJump.Name = "cboJump"
         Me.cboJump.Size = New System.Drawing.Size(112, 21)

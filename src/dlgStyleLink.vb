@@ -60,8 +60,8 @@ Public Class dlgStyleLink
         If DefLinkProp.Line.RoundedCorner <> chkRoundedCorner.Checked Then DefLinkProp.Line.RoundedCorner = chkRoundedCorner.Checked
         If DefLinkProp.DashStyle <> cboDashStyle.SelectedIndex Then DefLinkProp.DashStyle = cboDashStyle.SelectedIndex
         ' The index doubles as the width because the items are "0" to "4" in order; picking "3"
-        ' (index 3) sets DrawWidth 3.
-        If DefLinkProp.DrawWidth <> cboPenWidth.SelectedIndex Then DefLinkProp.DrawWidth = cboPenWidth.SelectedIndex
+        ' (index 3) sets DrawWidth 3. A width not in the list leaves nothing selected and is kept.
+        If cboPenWidth.SelectedIndex <> -1 AndAlso DefLinkProp.DrawWidth <> cboPenWidth.SelectedIndex Then DefLinkProp.DrawWidth = cboPenWidth.SelectedIndex
         If DefLinkProp.DrawColor.Equals(lblDrawColor.BackColor) = False Then DefLinkProp.DrawColor = lblDrawColor.BackColor
         If DefLinkProp.TextColor.Equals(lblTextColor.BackColor) = False Then DefLinkProp.TextColor = lblTextColor.BackColor
         If DefLinkProp.Font.Equals(lblFont.Font) = False Then DefLinkProp.Font = lblFont.Font

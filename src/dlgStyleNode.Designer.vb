@@ -108,6 +108,7 @@ Partial Public Class dlgStyleNode
         '
         'cboPenWidth
         '
+        Me.cboPenWidth.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboPenWidth.Location = New System.Drawing.Point(16, 80)
         Me.cboPenWidth.Name = "cboPenWidth"
         Me.cboPenWidth.Size = New System.Drawing.Size(112, 21)
@@ -131,6 +132,7 @@ Partial Public Class dlgStyleNode
         '
         'cboDashStyle
         '
+        Me.cboDashStyle.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboDashStyle.Location = New System.Drawing.Point(16, 32)
         Me.cboDashStyle.Name = "cboDashStyle"
         Me.cboDashStyle.Size = New System.Drawing.Size(112, 21)

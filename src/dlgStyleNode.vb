@@ -75,8 +75,8 @@ Partial Public Class dlgStyleNode
         End If
 
         ' The index doubles as the width: item "3" sits at index 3 and gives width 3, so the list
-        ' must keep "0" to "4" in order.
-        If Me.DefNodeProp.DrawWidth <> Me.cboPenWidth.SelectedIndex Then
+        ' must keep "0" to "4" in order. A width not in the list leaves nothing selected and is kept.
+        If Me.cboPenWidth.SelectedIndex <> -1 AndAlso Me.DefNodeProp.DrawWidth <> Me.cboPenWidth.SelectedIndex Then
             Me.DefNodeProp.DrawWidth = Me.cboPenWidth.SelectedIndex
         End If
 

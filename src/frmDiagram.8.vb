@@ -439,7 +439,7 @@ Partial Public Class frmDiagram
 
         itm = AddFlow1.SelectedItem
         For Each itm In AddFlow1.SelectedItems
-            If TypeOf itm Is Node Then
+            If TypeOf itm Is Node AndAlso DirectCast(itm, Node).Parent IsNot Nothing Then
                 nd = itm
                 li = nd.Parent
                 AddFlow1.SelectedItem = li
@@ -450,6 +450,7 @@ Partial Public Class frmDiagram
                 Exit For
             End If
         Next
+        If li Is Nothing Then Exit Sub
 
         od = New dlgStyleLink
         od.Text = "Flow Style"

@@ -20,7 +20,8 @@ Partial Public Class frmDiagram
         Dim FromNode, ToNode As Node
         Dim _item As Item = AddFlow1.SelectedItem
         For Each _item In AddFlow1.SelectedItems
-            If TypeOf _item Is Node Then
+            ' A node without a parent link (a state or a connector) is passed over.
+            If TypeOf _item Is Node AndAlso DirectCast(_item, Node).Parent IsNot Nothing Then
                 FromNode = DirectCast(_item, Node)
                 ' The selected node's Parent is cast to Link. DirectCast throws if the parent is
                 ' anything else.
@@ -43,8 +44,8 @@ Partial Public Class frmDiagram
             End If
         Next
 
-        ' Reached when nothing is selected, or when no selected item is a Node or a Link. No
-        ' dialog is shown in that case.
+        ' Reached when nothing is selected, or when no selected item is a Link or a node on one.
+        ' No dialog is shown in that case.
         If g Is Nothing Then
             Exit Sub
         End If

@@ -122,7 +122,7 @@ Public Class frmPOA
             y.TabPage1.Enabled = True
             y.TabPage2.Enabled = False
             y.TabPage1.Select()
-            y.TabControl1.SelectedIndex = 2
+            y.TabControl1.SelectedIndex = 0
             y.chkContextDiagram.Enabled = False
             Globals.Witch = ""
         End If

@@ -112,6 +112,10 @@ Public Class EditingTests
         child.mnuFormatResetP.PerformClick()
         Assert.Equal(Color.FromArgb(-5570646), process.FillColor)
         Assert.Equal(ShadowStyle.None, process.Shadow.Style)
+        process.DrawWidth = 5
+        Answer(Of dlgStyleNode)(Sub(d) d.btnSNOk.PerformClick())
+        child.mnuProcessStyle.PerformClick()
+        Assert.Equal(5, process.DrawWidth)
 
         ClickAt(child.AddFlow1, Point.Round(flow.Points(0)) + New Size(40, 0))
         Answer(Of dlgStyleLink)(Sub(d)
@@ -122,6 +126,15 @@ Public Class EditingTests
         child.mnuFlowStyle.PerformClick()
         Assert.Equal(Drawing2D.DashStyle.Dash, flow.DashStyle)
         Assert.Equal(Color.Blue, flow.DrawColor)
+        Answer(Of dlgStyleLink)(Sub(d)
+                                    ' A key typed into the combo's own edit box, where it has one.
+                                    Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                    Dim typed As Object = GetType(ComboBox).GetField("textbox_ctrl", flags).GetValue(d.cboDashStyle)
+                                    If typed IsNot Nothing Then GetType(Control).GetMethod("OnKeyPress", flags).Invoke(typed, {New KeyPressEventArgs("x"c)})
+                                    d.btnSLOk.PerformClick()
+                                End Sub)
+        child.mnuFlowStyle.PerformClick()
+        Assert.Equal(Drawing2D.DashStyle.Dash, flow.DashStyle)
         child.mnuFormatResetF.PerformClick()
         Assert.Equal(Drawing2D.DashStyle.Solid, flow.DashStyle)
 
@@ -134,18 +147,35 @@ Public Class EditingTests
                                 End Sub)
         chart.mnuTransitionStyle.PerformClick()
         Assert.Equal({Color.Green, Color.Green}, transition.Children.ConvertAll(Function(n) n.TextColor))
+        ' A connector or split/merge clicked after a link has no link of its own: no dialog opens.
+        For Each c In {(diagram:=chart, tool:=chart.mnuDrawopCT, link:=transition, style:=chart.mnuTransitionStyle),
+                       (diagram:=child, tool:=child.mnuDrawSplitMerge, link:=flow, style:=child.mnuFlowStyle)}
+            c.tool.PerformClick()
+            ClickAt(c.diagram.AddFlow1, New Point(400, 200))
+            c.diagram.mnuDefaultMode.PerformClick()
+            ClickAt(c.diagram.AddFlow1, Point.Round(c.link.Points(0)) + New Size(40, 0))
+            ClickAt(c.diagram.AddFlow1, New Point(400, 200))
+            c.style.PerformClick()
+            Assert.True(c.style.Enabled)
+        Next
     End Sub
 
     <Fact>
     Public Sub GridProperties_OkChangesTheGridAndCancelLeavesIt()
         Dim flow As Link = Nothing
         Dim child As frmDiagram = FlowDiagram(flow)
+        Dim stayed As Boolean
         Answer(Of dlgGridProperties)(Sub(d)
                                          d.chkGridShow.Checked = False
+                                         d.txtGridSizeX.Text = "2o"
+                                         d.btnGridOk.PerformClick()
+                                         Application.DoEvents()
+                                         stayed = d.Visible
                                          d.txtGridSizeX.Text = "20"
                                          d.btnGridCancel.PerformClick()
                                      End Sub)
         child.mnuGridProperties.PerformClick()
+        Assert.True(stayed)
         Assert.True(child.AddFlow1.Grid.Draw)
         Assert.Equal(New Size(16, 16), child.AddFlow1.Grid.Size)
         Answer(Of dlgGridProperties)(Sub(d)
