@@ -127,7 +127,6 @@ Partial Class dlgGridProperties
         '
         'btnGridOk
         '
-        Me.btnGridOk.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnGridOk.Location = New System.Drawing.Point(202, 105)
         Me.btnGridOk.Name = "btnGridOk"
         Me.btnGridOk.Size = New System.Drawing.Size(96, 24)

@@ -41,8 +41,9 @@ Public Class dlgGridProperties
     End Sub
 
     Private Sub btnGridOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGridOk.Click
-        ' A size box without a number keeps the dialog open, with nothing changed.
-        If Not (IsNumeric(txtGridSizeX.Text) And IsNumeric(txtGridSizey.Text)) Then DialogResult = DialogResult.None : Return
+        ' OK closes the dialog only when both size boxes hold numbers; otherwise it stays open
+        ' with nothing changed.
+        If Not (IsNumeric(txtGridSizeX.Text) And IsNumeric(txtGridSizey.Text)) Then Return
 
         'Modify the Grid Properties only if it changed
         If Not Me.Grid.Draw = chkGridShow.Checked Then Me.Grid.Draw = chkGridShow.Checked
@@ -53,6 +54,7 @@ Public Class dlgGridProperties
         If Not Me.Grid.Color.Equals(lblGridColor.BackColor) Then Me.Grid.Color = lblGridColor.BackColor
         ' Size is always reassigned.
         Me.Grid.Size = New System.Drawing.Size(CInt(txtGridSizeX.Text), CInt(txtGridSizey.Text))
+        DialogResult = DialogResult.OK
 
     End Sub
 

@@ -164,13 +164,13 @@ Public Class EditingTests
     Public Sub GridProperties_OkChangesTheGridAndCancelLeavesIt()
         Dim flow As Link = Nothing
         Dim child As frmDiagram = FlowDiagram(flow)
-        Dim stayed As Boolean
+        Dim closing, stayed As Boolean
         Answer(Of dlgGridProperties)(Sub(d)
                                          d.chkGridShow.Checked = False
                                          d.txtGridSizeX.Text = "2o"
+                                         AddHandler d.FormClosing, Sub() closing = True
                                          d.btnGridOk.PerformClick()
-                                         Application.DoEvents()
-                                         stayed = d.Visible
+                                         stayed = Not closing
                                          d.txtGridSizeX.Text = "20"
                                          d.btnGridCancel.PerformClick()
                                      End Sub)
