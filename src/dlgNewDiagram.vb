@@ -36,5 +36,6 @@ Public Class dlgNewDiagram : Inherits System.Windows.Forms.Form
         Dim dlg As New dlgNotValid
         dlg.Label1.Text = "No valid diagram name!"
         dlg.ShowDialog(Me)
+        dlg.Dispose()
     End Sub
 End Class

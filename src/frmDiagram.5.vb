@@ -398,7 +398,7 @@ Partial Public Class frmDiagram
         Dim texto As String = ""
         Dim texto2 As String = ""
         Dim texto3 As String = ""
-        Dim posini As Integer
+        Dim posini As Integer = nodoprincipal.Text.Length
         ' Node text is "name" CRLF CRLF "body". The loop bound of Length-4 keeps i+3 in range, so
         ' text shorter than four characters runs no iterations. Only the first separator is
         ' recorded, and any later separators stay inside the body.
@@ -419,8 +419,8 @@ Partial Public Class frmDiagram
         Dim pos1 As Integer
         pos1 = nodoprincipal.Text.Length
         ' Example: "Customer" CRLF CRLF "id, name" gives posini 8, texto "Customer", and texto2
-        ' from index 12, "id, name". Text without a separator leaves posini at 0, so the name
-        ' field opens empty.
+        ' from index 12, "id, name". Text without a separator leaves posini at the text's
+        ' length, so it all goes to the name field.
         For i As Integer = 0 To posini - 1
             texto += nodoprincipal.Text(i)
         Next
@@ -452,8 +452,8 @@ Partial Public Class frmDiagram
         Dim texto2 As String = ""
         Dim texto3 As String = ""
         Dim texto4 As String = ""
-        Dim posini As Integer
-        Dim posini2 As Integer
+        Dim posini As Integer = nodoprincipal.Text.Length
+        Dim posini2 As Integer = nodoprincipal.Text.Length
         ' Process text has three parts separated by CRLF CRLF. Example: "P1" CRLF CRLF "in" CRLF
         ' CRLF "out" gives posini 2, posini2 8, texto "P1", texto2 "in" and texto3 "out".
         For i As Integer = 0 To nodoprincipal.Text.Length - 1 - 3
@@ -525,7 +525,7 @@ Partial Public Class frmDiagram
         Dim texto As String = ""
         Dim texto2 As String = ""
         Dim texto3 As String = ""
-        Dim posini As Integer
+        Dim posini As Integer = nodoprincipal.Text.Length
         For i As Integer = 0 To nodoprincipal.Text.Length - 1 - 3
             If nodoprincipal.Text(i) & nodoprincipal.Text(i + 1) & nodoprincipal.Text(i + 2) & nodoprincipal.Text(i + 3) = Chr(13) & Chr(10) & Chr(13) & Chr(10) Then
                 Select Case cont

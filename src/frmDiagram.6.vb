@@ -49,7 +49,8 @@ Partial Public Class frmDiagram
     End Sub
 
     Private Sub AddFlow1_BeforeAddNode(ByVal sender As Object, ByVal e As Lassalle.Flow.BeforeAddNodeEventArgs) Handles AddFlow1.BeforeAddNode
-        Dim DrawColor As Color
+        ' The outline of the op-CF and op-CT connectors: black, like the other node kinds.
+        Dim DrawColor As Color = Color.FromArgb(-16777216)
 
         If mnuDrawEntity.Checked = True Then
             ' Cancels the node the control would add at the click. A node is added in code only if
@@ -130,6 +131,7 @@ Partial Public Class frmDiagram
                 If bold = True And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                 Nodo.Selected = True
             End If
+            Dlg.Dispose()
         End If
 
         If mnuDrawProcess.Checked = True Then
@@ -239,6 +241,7 @@ Partial Public Class frmDiagram
                 If bold = True And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                 Nodo.Selected = True
             End If
+            Dlg.Dispose()
         End If
 
         If mnuDrawState.Checked = True Then
@@ -308,6 +311,7 @@ Partial Public Class frmDiagram
                 If bold = True And italic = True And strikeout = True And underline = True Then Nodo.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                 Nodo.Selected = True
             End If
+            Dlg.Dispose()
         End If
 
         If mnuDrawSplitMerge.Checked = True Then

@@ -173,6 +173,7 @@ Partial Public Class frmDiagram
                 vLink.Children.Item(0).Selected = True
                 vLink.Children.Item(0).ZOrder = 0
             End If
+            dlgSpecificationFlow1.Dispose()
         End If
         ' This is a separate If, not an Else. If both menu items are checked, it runs after the
         ' flow branch, unless that branch left by Exit Sub.
@@ -396,6 +397,7 @@ Partial Public Class frmDiagram
                 vLink.Children.Item(1).ZOrder = 0
                 vLink.Children.Item(0).ZOrder = 0
             End If
+            dlgEspecificacion.Dispose()
         End If
     End Sub
 

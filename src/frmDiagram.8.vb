@@ -367,6 +367,7 @@ Partial Public Class frmDiagram
             nd.Shadow.Color = od.DefNodeProp.Shadow.Color
             nd.Font = od.DefNodeProp.Font
         End If
+        od.Dispose()
     End Sub
 
     Private Sub mnuFormatP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatP.Click
@@ -398,6 +399,7 @@ Partial Public Class frmDiagram
             nd.Shadow.Color = od.DefNodeProp.Shadow.Color
             nd.Font = od.DefNodeProp.Font
         End If
+        od.Dispose()
     End Sub
 
     Private Sub mnuFormatS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatS.Click
@@ -429,6 +431,7 @@ Partial Public Class frmDiagram
             nd.Shadow.Color = od.DefNodeProp.Shadow.Color
             nd.Font = od.DefNodeProp.Font
         End If
+        od.Dispose()
     End Sub
 
     Private Sub mnuFormatF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatF.Click
@@ -472,6 +475,7 @@ Partial Public Class frmDiagram
             nd.TextColor = od.DefLinkProp.TextColor
             nd.Font = od.DefLinkProp.Font
         End If
+        od.Dispose()
     End Sub
 
 #End Region

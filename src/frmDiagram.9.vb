@@ -82,6 +82,7 @@ Partial Public Class frmDiagram
             ToNode.Font = dlgStyle.DefLinkProp.Font
 
         End If
+        dlgStyle.Dispose()
 
     End Sub
     '

@@ -164,6 +164,7 @@ Public Class frmPOA
 
         Else
         End If
+        y.Dispose()
 
     End Function
 
@@ -247,6 +248,7 @@ Public Class frmPOA
         Dim aboutBox As New dlgAbout
         ' Passing Me makes this window the owner, so the box stays above it.
         aboutBox.ShowDialog(Me)
+        aboutBox.Dispose()
     End Sub
 
 #End Region
