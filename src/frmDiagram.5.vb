@@ -226,15 +226,18 @@ Partial Public Class frmDiagram
         AddFlow1.CanUndoRedo = False
         AddFlow1.Nodes.Clear()
 
-        Serial.XMLToFlow(textReader, AddFlow1)
-
-        AddFlow1.CanUndoRedo = True
+        ' A file that does not read as a diagram throws here; undo and the stream are restored
+        ' and closed all the same.
+        Try
+            Serial.XMLToFlow(textReader, AddFlow1)
+        Finally
+            AddFlow1.CanUndoRedo = True
+            fileStream.Close()
+        End Try
 
         'Clear the change flag
 
         AddFlow1.SetChangedFlag(False)
-
-        fileStream.Close()
     End Sub
 
 
