@@ -2,6 +2,7 @@ Option Explicit On
 
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
+Imports System.Drawing.Imaging
 Imports System.Xml
 Imports System.Xml.Serialization
 Imports System.IO
@@ -11,6 +12,7 @@ Imports Lassalle.PrnFlow
 Partial Public Class frmDiagram
     Inherits System.Windows.Forms.Form
 
+#Region "Variables"
     ''' <summary>
     ''' Visual Basic ignores case, so this field and the PrnFlow type share one name. That is why
     ''' the type is written with its full namespace, and any other reference to the type inside this
@@ -89,6 +91,7 @@ Partial Public Class frmDiagram
     ''' assigned first.
     ''' </summary>
     Private pagesize As SizeF
+#End Region
 
     ''' <summary>
     ''' Because the field is WithEvents, assigning a different AddFlow object moves every
