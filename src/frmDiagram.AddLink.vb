@@ -13,26 +13,26 @@ Partial Public Class frmDiagram
             ' leaves no link at all. The only link is the one CreateLink makes after the dialog
             ' returns OK, which lets the label nodes be attached to it.
             e.Cancel.Cancel = True
-            ' If a 17x17 Ghost origin already has exactly one link, the drag ends with no link and
+            ' If a 17x17 connector origin already has exactly one link, the drag ends with no link and
             ' no dialog. Zero links, or two or more, fall through to the next check.
-            If (e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.Ghost) Then
+            If (e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.HalfEllipse) Then
                 'sin confirmacion si el nodo ya tiene una conexión con algun otro nodo
                 If e.Org.InLinks.Count + e.Org.OutLinks.Count = 1 Then Exit Sub
             End If
 
-            If (e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.Ghost) Then
+            If (e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.HalfEllipse) Then
                 'sin confirmacion si el nodo ya tiene una conexión con algun otro nodo
                 If e.Dst.InLinks.Count + e.Dst.OutLinks.Count = 1 Then Exit Sub
             End If
 
-            ' Refuses a link whose two ends are both 17x17 Ghost nodes.
-            If (e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.Ghost) And
-               (e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.Ghost) Then ' Solo se permite la linea si los dos extremos estan conectados a una caja
+            ' Refuses a link whose two ends are both 17x17 connectors.
+            If (e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.HalfEllipse) And
+               (e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.HalfEllipse) Then ' Solo se permite la linea si los dos extremos estan conectados a una caja
                 Exit Sub
             End If
 
-            ' In "cd" any two Ghost nodes are refused, not only the 17x17 ones tested above.
-            If DiaTypek = "cd" And e.Org.Shape.Style = ShapeStyle.Ghost And e.Dst.Shape.Style = ShapeStyle.Ghost Then ' En el area de clases no permite unir clases directamente
+            ' In "cd" any two HalfEllipse nodes are refused, not only the 17x17 ones tested above.
+            If DiaTypek = "cd" And e.Org.Shape.Style = ShapeStyle.HalfEllipse And e.Dst.Shape.Style = ShapeStyle.HalfEllipse Then ' En el area de clases no permite unir clases directamente
                 Exit Sub
             End If
 
@@ -57,7 +57,7 @@ Partial Public Class frmDiagram
                 If Me.PosCreaX < 0 Then Me.PosCreaX = 0
                 If Me.PosCreaY < 0 Then Me.PosCreaY = 0
                 Dim thisNode As Node = AddFlow1.Nodes.Add(Me.PosCreaX, Me.PosCreaY, 96, 16)
-                thisNode.Shape.Style = Lassalle.Flow.ShapeStyle.Ghost
+                thisNode.Shape.Style = Lassalle.Flow.ShapeStyle.HalfEllipse
                 thisNode.DrawColor = Color.Transparent
                 thisNode.Text = dlgSpecificationFlow1.txtField1.Text
                 thisNode.Alignment = 0
@@ -180,18 +180,18 @@ Partial Public Class frmDiagram
         If mnuDrawTransition.Checked Then
             e.Cancel.Cancel = True
 
-            If (e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.Ghost) Then
+            If (e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.HalfEllipse) Then
                 'sin confirmacion si el nodo ya tiene una conexión con algun otro nodo
                 If e.Org.InLinks.Count + e.Org.OutLinks.Count = 1 Then Exit Sub
             End If
 
-            If (e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.Ghost) Then
+            If (e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.HalfEllipse) Then
                 'sin confirmacion si el nodo ya tiene una conexión con algun otro nodo
                 If e.Dst.InLinks.Count + e.Dst.OutLinks.Count = 1 Then Exit Sub
             End If
 
-            If (e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.Ghost) And
-               (e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.Ghost) Then ' Solo se permite la linea si los dos extremos estan conectados a una caja
+            If (e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.HalfEllipse) And
+               (e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.HalfEllipse) Then ' Solo se permite la linea si los dos extremos estan conectados a una caja
                 Exit Sub
             End If
             ' A transition link gets two labels, from txtField2 and txtField3, prefixed "c: " and
@@ -209,7 +209,7 @@ Partial Public Class frmDiagram
                 If Me.PosCreaX < 0 Then Me.PosCreaX = 0
                 If Me.PosCreaY < 0 Then Me.PosCreaY = 0
                 Dim thisNodeA As Node = AddFlow1.Nodes.Add(Me.PosCreaX, Me.PosCreaY, 96, 16)
-                thisNodeA.Shape.Style = Lassalle.Flow.ShapeStyle.Ghost
+                thisNodeA.Shape.Style = Lassalle.Flow.ShapeStyle.HalfEllipse
                 thisNodeA.DrawColor = Color.Transparent
                 thisNodeA.Text = "c: " + dlgEspecificacion.txtField2.Text
                 thisNodeA.Alignment = 0
@@ -220,7 +220,7 @@ Partial Public Class frmDiagram
 
                 ' Label B is 16 below A, directly under it.
                 Dim thisNodeB As Node = AddFlow1.Nodes.Add(Me.PosCreaX, Me.PosCreaY + 16, 96, 16)
-                thisNodeB.Shape.Style = Lassalle.Flow.ShapeStyle.Ghost
+                thisNodeB.Shape.Style = Lassalle.Flow.ShapeStyle.HalfEllipse
                 thisNodeB.DrawColor = Color.Transparent
                 thisNodeB.Text = "a: " + dlgEspecificacion.txtField3.Text
                 thisNodeB.Hidden = False
@@ -431,9 +431,9 @@ Partial Public Class frmDiagram
         Dim myitem As Lassalle.Flow.Item = AddFlow1.SelectedItem
         If Not myitem Is Nothing And TypeOf myitem Is Node Then
             Dim myNode As Node = CType(myitem, Lassalle.Flow.Node)
-            ' Only resizable Ghost nodes in "cd" or "fd" that are not labels (ImageIndex above -5)
+            ' Only resizable HalfEllipse nodes in "cd" or "fd" that are not labels (ImageIndex above -5)
             ' get the 32x32 minimum and the grid snap.
-            If myNode.Shape.Style = Lassalle.Flow.ShapeStyle.Ghost And
+            If myNode.Shape.Style = Lassalle.Flow.ShapeStyle.HalfEllipse And
             (DiaTypek = "cd" Or DiaTypek = "fd") And
              myNode.XSizeable And myNode.ImageIndex > -5 Then
                 ' Rect is a RectangleF structure, so the node changes only when the edited copy is
@@ -464,10 +464,10 @@ Partial Public Class frmDiagram
                 myNode.Rect = r
             End If
 
-            If myNode.Shape.Style = Lassalle.Flow.ShapeStyle.Ghost And
+            If myNode.Shape.Style = Lassalle.Flow.ShapeStyle.HalfEllipse And
                 DiaTypek = "sc" And
                  myNode.XSizeable And myNode.ImageIndex > -5 Then
-                ' Same rule for "sc" Ghost nodes, with a minimum of 48 wide by 32 high.
+                ' Same rule for "sc" HalfEllipse nodes, with a minimum of 48 wide by 32 high.
                 Dim r As New RectangleF(myNode.Rect.Location, myNode.Rect.Size)
                 If myNode.Rect.Height < 32 Or myNode.Rect.Width < 48 Then
                     If myNode.Rect.Height < 32 Then r.Height = 32

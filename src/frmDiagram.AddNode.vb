@@ -13,7 +13,7 @@ Partial Public Class frmDiagram
         AddFlow1.CanDrawNode = False
         AddFlow1.CanDrawLink = True
         AddFlow1.DefLinkProp.ArrowDst.Filled = True
-        AddFlow1.DefNodeProp.Shape.Style = ShapeStyle.RoundedHRect
+        AddFlow1.DefNodeProp.Shape.Style = ShapeStyle.HalfEllipse
         AddFlow1.DefNodeProp.LabelEdit = False
         AddFlow1.CanSizeNode = True
         AddFlow1.CanMultiLink = True
@@ -28,7 +28,7 @@ Partial Public Class frmDiagram
         ' adds the small node.
         AddFlow1.CanDrawNode = True
         AddFlow1.CanDrawLink = False
-        AddFlow1.DefNodeProp.Shape.Style = ShapeStyle.RoundedHRect
+        AddFlow1.DefNodeProp.Shape.Style = ShapeStyle.HalfEllipse
         AddFlow1.DefNodeProp.LabelEdit = False
         AddFlow1.CanSizeNode = True
         AddFlow1.CanMultiLink = True
@@ -71,7 +71,7 @@ Partial Public Class frmDiagram
                         ' Only diagram types "cd" and "fd" count existing letters. Join points are
                         ' left out by their XSizeable = False. In any other type nothing matches,
                         ' so the proposed letter is always "a".
-                        If n.Shape.Style = ShapeStyle.RoundedHRect And (DiaTypek = "cd" Or DiaTypek = "fd") And n.XSizeable = True And n.ImageIndex > -5 Then
+                        If n.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And n.XSizeable = True And n.ImageIndex > -5 Then
                             If n.Text(0) = Chr(CharNumber) Then
                                 Libre = False
                                 Exit For
@@ -138,13 +138,13 @@ Partial Public Class frmDiagram
             e.Cancel.Cancel = True
 
             Dim Item As Item
-            ' In a context diagram any ellipse counts as the one allowed process. The click is
+            ' In a context diagram any Rectangle node counts as the one allowed process. The click is
             ' refused before a number is chosen or a dialog opens.
             If DiaTypek = "cd" Then
                 For Each Item In AddFlow1.Items
                     If Not Item Is Nothing And TypeOf (Item) Is Node Then
                         Dim Node As Node = CType(Item, Node)
-                        If Node.Shape.Style = ShapeStyle.Ellipse Then
+                        If Node.Shape.Style = ShapeStyle.Rectangle Then
                             Dim resp As New dlgNotValid
                             resp.Label1.Text = "There is already a process in the context diagram!"
                             resp.ShowDialog(Me)
@@ -166,7 +166,7 @@ Partial Public Class frmDiagram
                     For Each Item In AddFlow1.Items
                         If TypeOf (Item) Is Node Then
                             Dim Node As Node = CType(Item, Node)
-                            If Node.Shape.Style = ShapeStyle.Ellipse Then
+                            If Node.Shape.Style = ShapeStyle.Rectangle Then
                                 ' The number is read with Val over the first two characters of the
                                 ' text. With processes 1 and 2 present, the next number is 3. A
                                 ' one-digit number stays correct because Val stops at the line
@@ -255,7 +255,7 @@ Partial Public Class frmDiagram
                 For Each itm In AddFlow1.Items
                     If TypeOf (itm) Is Node Then
                         Dim n As Node = CType(itm, Node)
-                        If n.Shape.Style = ShapeStyle.RoundedHRect And DiaTypek = "sc" And n.XSizeable = True And n.ImageIndex > -5 Then
+                        If n.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And n.XSizeable = True And n.ImageIndex > -5 Then
                             ' The numbering works like the process numbering: Val over the first
                             ' two characters. It only counts in diagram type "sc", and join points
                             ' are left out by their XSizeable = False.

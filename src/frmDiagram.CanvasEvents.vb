@@ -21,19 +21,19 @@ Partial Public Class frmDiagram
                     y = nd.Location.Y
                     wdt = AddFlow1.Grid.Size.Width
                     hgt = AddFlow1.Grid.Size.Height
-                    If (nd.Shape.Style = ShapeStyle.shpImage And (DiaTypek = "cd" Or DiaTypek = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
+                    If (nd.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
                         nd.Location = New PointF(Int(x / wdt) * wdt, Int(y / hgt) * hgt)
                     End If
-                    If (nd.Shape.Style = ShapeStyle.shpRectangle) Then
+                    If (nd.Shape.Style = ShapeStyle.Rectangle) Then
                         nd.Location = New PointF(Int(x / wdt) * wdt, Int(y / hgt) * hgt)
                     End If
-                    If (nd.Shape.Style = ShapeStyle.shpImage And DiaTypek = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
+                    If (nd.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
                         nd.Location = New PointF(Int(x / wdt) * wdt, Int(y / hgt) * hgt)
                     End If
-                    If (nd.Shape.Style = ShapeStyle.shpImage And nd.ImageIndex = -5) Then
+                    If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5) Then
                         nd.Location = New PointF(Int(x / wdt) * wdt, Int(y / hgt) * hgt)
                     End If
-                    If (nd.Shape.Style = ShapeStyle.shpEllipse) Then
+                    If (nd.Shape.Style = ShapeStyle.TriangleTop) Then
                         nd.Location = New PointF((Int(x / wdt) + 1) * wdt - 8, (Int(y / hgt) + 1) * hgt - 8)
                     End If
                     If nd.Size.Height = 17 And nd.Size.Width = 17 Then
@@ -45,18 +45,18 @@ Partial Public Class frmDiagram
     End Sub
 
     Private Sub AddFlow1_BeforeChangeOrg(ByVal sender As Object, ByVal e As Lassalle.Flow.BeforeChangeOrgEventArgs) Handles AddFlow1.BeforeChangeOrg
-        If e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.shpImage Then
+        If e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.HalfEllipse Then
             If e.Org.InLinks.Count + e.Org.OutLinks.Count = 1 Then
                 e.Cancel.Cancel = True
                 Exit Sub
             End If
         End If
-        If e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.shpImage And e.Link.Dst.Size.Height = 17 And e.Link.Dst.Size.Width = 17 And e.Link.Dst.Shape.Style = ShapeStyle.shpImage Then
+        If e.Org.Size.Height = 17 And e.Org.Size.Width = 17 And e.Org.Shape.Style = ShapeStyle.HalfEllipse And e.Link.Dst.Size.Height = 17 And e.Link.Dst.Size.Width = 17 And e.Link.Dst.Shape.Style = ShapeStyle.HalfEllipse Then
             e.Cancel.Cancel = True
             Exit Sub
         End If
         If (DiaTypek = "cd") Then
-            If e.Org.Shape.Style = ShapeStyle.shpImage And e.Link.Dst.Shape.Style = ShapeStyle.shpImage Then
+            If e.Org.Shape.Style = ShapeStyle.HalfEllipse And e.Link.Dst.Shape.Style = ShapeStyle.HalfEllipse Then
                 e.Cancel.Cancel = True
                 Exit Sub
             End If
@@ -64,18 +64,18 @@ Partial Public Class frmDiagram
     End Sub
 
     Private Sub AddFlow1_BeforeChangeDst(ByVal sender As Object, ByVal e As Lassalle.Flow.BeforeChangeDstEventArgs) Handles AddFlow1.BeforeChangeDst
-        If e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.shpImage Then
+        If e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.HalfEllipse Then
             If e.Dst.InLinks.Count + e.Dst.OutLinks.Count = 1 Then
                 e.Cancel.Cancel = True
                 Exit Sub
             End If
         End If
-        If e.Link.Org.Size.Height = 17 And e.Link.Org.Size.Width = 17 And e.Link.Org.Shape.Style = ShapeStyle.shpImage And e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.shpImage Then
+        If e.Link.Org.Size.Height = 17 And e.Link.Org.Size.Width = 17 And e.Link.Org.Shape.Style = ShapeStyle.HalfEllipse And e.Dst.Size.Height = 17 And e.Dst.Size.Width = 17 And e.Dst.Shape.Style = ShapeStyle.HalfEllipse Then
             e.Cancel.Cancel = True
             Exit Sub
         End If
         If (DiaTypek = "cd") Then
-            If e.Link.Org.Shape.Style = ShapeStyle.shpImage And e.Dst.Shape.Style = ShapeStyle.shpImage Then
+            If e.Link.Org.Shape.Style = ShapeStyle.HalfEllipse And e.Dst.Shape.Style = ShapeStyle.HalfEllipse Then
                 e.Cancel.Cancel = True
                 Exit Sub
             End If
@@ -121,7 +121,7 @@ Partial Public Class frmDiagram
 
             ElseIf TypeOf (.SelectedItem) Is Node Then
                 nd = AddFlow1.SelectedItem
-                If (nd.Shape.Style = ShapeStyle.shpImage And (DiaTypek = "cd" Or DiaTypek = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
                     stbDiagram.Panels(0).Text = "Type of Element: External Entity"
                     mnuEntityStyle.Enabled = True
                     mnuProcessStyle.Enabled = False
@@ -138,7 +138,7 @@ Partial Public Class frmDiagram
                         cmnuMouseRightE.Show(Me, New Point(e.X, e.Y))
                     End If
                 End If
-                If nd.Shape.Style = ShapeStyle.shpRectangle Then
+                If nd.Shape.Style = ShapeStyle.Rectangle Then
                     stbDiagram.Panels(0).Text = "Type of Element: Process"
                     mnuEntityStyle.Enabled = False
                     mnuProcessStyle.Enabled = True
@@ -156,7 +156,7 @@ Partial Public Class frmDiagram
                     End If
 
                 End If
-                If (nd.Shape.Style = ShapeStyle.shpImage And DiaTypek = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
                     stbDiagram.Panels(0).Text = "Type of Element: State"
                     mnuEntityStyle.Enabled = False
                     mnuProcessStyle.Enabled = False
@@ -174,7 +174,7 @@ Partial Public Class frmDiagram
                     End If
 
                 End If
-                If (nd.Shape.Style = ShapeStyle.shpEllipse) Then
+                If (nd.Shape.Style = ShapeStyle.TriangleTop) Then
                     stbDiagram.Panels(0).Text = "Type of Element: Split/Merge"
                     stbDiagram.Panels(1).Text = "Name: (none)"
 
@@ -204,7 +204,7 @@ Partial Public Class frmDiagram
 
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.shpImage And nd.ImageIndex = -5 And (DiaTypek = "fd" Or DiaTypek = "cd")) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And (DiaTypek = "fd" Or DiaTypek = "cd")) Then
                     stbDiagram.Panels(0).Text = "Type of Element: Flow"
                     stbDiagram.Panels(1).Text = "Name: " & nd.Parent.Children(0).Text
 
@@ -225,7 +225,7 @@ Partial Public Class frmDiagram
                     nd.Parent.Selected = True
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.shpImage And nd.ImageIndex = -5 And DiaTypek = "sc") Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And DiaTypek = "sc") Then
                     stbDiagram.Panels(0).Text = "Type of Element: Transition"
 
                     If e.Button = MouseButtons.Right Then
@@ -304,24 +304,24 @@ Partial Public Class frmDiagram
         With AddFlow1
             If TypeOf (.SelectedItem) Is Node Then
                 nd = AddFlow1.SelectedItem
-                If (nd.Shape.Style = ShapeStyle.shpImage And (DiaTypek = "cd" Or DiaTypek = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
                     mnuSpecificationE_Click(Nothing, Nothing)
                 End If
 
-                If nd.Shape.Style = ShapeStyle.shpRectangle Then
+                If nd.Shape.Style = ShapeStyle.Rectangle Then
                     mnuSpecificationP_Click(Nothing, Nothing)
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.shpImage And DiaTypek = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
                     mnuSpecificationS_Click(Nothing, Nothing)
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.shpImage And nd.ImageIndex = -5 And (DiaTypek = "fd" Or DiaTypek = "cd")) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And (DiaTypek = "fd" Or DiaTypek = "cd")) Then
                     AddFlow1.SelectedItem = nd.Parent
                     mnuSpecificationF_Click(Nothing, Nothing)
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.shpImage And nd.ImageIndex = -5 And DiaTypek = "sc") Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And DiaTypek = "sc") Then
                     AddFlow1.SelectedItem = nd.Parent
                     mnuSpecificationT_Click(Nothing, Nothing)
                 End If

@@ -38,11 +38,11 @@ Partial Public Class frmDiagram
             If Item.Selectable And TypeOf Item Is Node Then
                 Node = CType(Item, Node)
                 ' The three node blocks are separate Ifs, not ElseIf, but at most one can match a
-                ' node. A rounded rectangle is not ssLine, and the two ssLine blocks need
+                ' node. A Rectangle is not a HalfEllipse, and the two HalfEllipse blocks need
                 ' different DiaTypek values. And is used rather than AndAlso, so every operand is
                 ' evaluated even when an earlier one is False.
-                If Node.Shape.Style = ShapeStyle.ssLine And (DiaTypek = "cd" Or DiaTypek = "fd") And Node.XSizeable = True And Node.ImageIndex > -5 Then 'DDTypes
-                    ' shadowstyle is 1 in this block and 0 in the other two, so lines in fd and cd
+                If Node.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And Node.XSizeable = True And Node.ImageIndex > -5 Then 'DDTypes
+                    ' shadowstyle is 1 in this block and 0 in the other two, so entities in fd and cd
                     ' diagrams are the only nodes here given a non-zero shadow style.
                     dashstyle = 0 : drawwidth = 1 : shadowstyle = 1 : fillcolor = -2894893
                     ' Colours are packed ARGB Int32 values read by Color.FromArgb, with alpha in
@@ -87,9 +87,9 @@ Partial Public Class frmDiagram
                     If bold = False And italic = True And strikeout = True And underline = True Then Node.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                     If bold = True And italic = True And strikeout = True And underline = True Then Node.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                 End If
-                ' Rounded rectangles are reset whatever DiaTypek is, unlike the two ssLine blocks,
+                ' Rectangles are reset whatever DiaTypek is, unlike the two HalfEllipse blocks,
                 ' which depend on the diagram type.
-                If Node.Shape.Style = ShapeStyle.ssRoundedRectangle Then 'DDTypes
+                If Node.Shape.Style = ShapeStyle.Rectangle Then 'DDTypes
                     dashstyle = 0 : drawwidth = 1 : shadowstyle = 0 : fillcolor = -5570646
                     drawcolor = -16777216 : textcolor = -16777216 : shadowcolor = -8355712
                     fontname = "Arial" : fontsize = 9
@@ -99,7 +99,7 @@ Partial Public Class frmDiagram
                     Node.FillColor = Color.FromArgb(CInt(fillcolor))
                     Node.DrawColor = Color.FromArgb(CInt(drawcolor))
                     Node.TextColor = Color.FromArgb(CInt(textcolor))
-                    ' Rounded rectangles share their templates across groups 1 and 2 of Interiors,
+                    ' Rectangles share their templates across groups 1 and 2 of Interiors,
                     ' five entries in all, and each one gets the node's text colour.
                     AddFlow1.Interiors.Item(1).Item(0).TextColor = Color.FromArgb(CInt(textcolor))
                     AddFlow1.Interiors.Item(1).Item(1).TextColor = Color.FromArgb(CInt(textcolor))
@@ -124,9 +124,9 @@ Partial Public Class frmDiagram
                     If bold = False And italic = True And strikeout = True And underline = True Then Node.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                     If bold = True And italic = True And strikeout = True And underline = True Then Node.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                 End If
-                ' The same ssLine test as the fd and cd block, but for sc diagrams. Only fillcolor
+                ' The same HalfEllipse test as the fd and cd block, but for sc diagrams. Only fillcolor
                 ' and shadowstyle differ, and the templates updated are in group 3.
-                If Node.Shape.Style = ShapeStyle.ssLine And DiaTypek = "sc" And Node.XSizeable = True And Node.ImageIndex > -5 Then 'DDTypes
+                If Node.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And Node.XSizeable = True And Node.ImageIndex > -5 Then 'DDTypes
                     dashstyle = 0 : drawwidth = 1 : shadowstyle = 0 : fillcolor = -5581313
                     drawcolor = -16777216 : textcolor = -16777216 : shadowcolor = -8355712
                     fontname = "Arial" : fontsize = 9
@@ -136,7 +136,7 @@ Partial Public Class frmDiagram
                     Node.FillColor = Color.FromArgb(CInt(fillcolor))
                     Node.DrawColor = Color.FromArgb(CInt(drawcolor))
                     Node.TextColor = Color.FromArgb(CInt(textcolor))
-                    ' Group 3 of Interiors holds the sc line templates, and its first two entries
+                    ' Group 3 of Interiors holds the sc state templates, and its first two entries
                     ' are kept in step with the node's text colour.
                     AddFlow1.Interiors.Item(3).Item(0).TextColor = Color.FromArgb(CInt(textcolor))
                     AddFlow1.Interiors.Item(3).Item(1).TextColor = Color.FromArgb(CInt(textcolor))

@@ -6,23 +6,11 @@ Imports System.Drawing.Drawing2D
 
 Namespace Lassalle.Flow
 
-    ''' <summary>
-    ''' Tallerex sets a node kind under one name and reads it under others, so each group of names
-    ''' shares one value: entities, states, connectors and link labels; processes; split/merge.
-    ''' </summary>
     Public Enum ShapeStyle
         NoShape = 0
         HalfEllipse = 1
-        RoundedHRect = 1
-        Ghost = 1
-        shpImage = 1
-        ssLine = 1
         Rectangle = 2
-        Ellipse = 2
-        shpRectangle = 2
-        ssRoundedRectangle = 2
         TriangleTop = 3
-        shpEllipse = 3
         TextBox = 4
     End Enum
 
