@@ -60,7 +60,7 @@ Partial Public Class frmDiagram
                 thisNode.Shape.Style = Lassalle.Flow.ShapeStyle.HalfEllipse
                 thisNode.DrawColor = Color.Transparent
                 thisNode.Text = dlgSpecificationFlow1.txtField1.Text
-                thisNode.Alignment = 0
+                thisNode.Alignment = Alignment.Middle
                 thisNode.InLinkable = False
                 thisNode.OutLinkable = False
                 thisNode.FillColor = Color.Empty
@@ -212,7 +212,7 @@ Partial Public Class frmDiagram
                 thisNodeA.Shape.Style = Lassalle.Flow.ShapeStyle.HalfEllipse
                 thisNodeA.DrawColor = Color.Transparent
                 thisNodeA.Text = "c: " + dlgEspecificacion.txtField2.Text
-                thisNodeA.Alignment = 0
+                thisNodeA.Alignment = Alignment.Middle
                 thisNodeA.InLinkable = False
                 thisNodeA.OutLinkable = False
                 thisNodeA.FillColor = Color.Empty
@@ -225,7 +225,7 @@ Partial Public Class frmDiagram
                 thisNodeB.Text = "a: " + dlgEspecificacion.txtField3.Text
                 thisNodeB.Hidden = False
                 thisNodeB.Selectable = True
-                thisNodeB.Alignment = 0
+                thisNodeB.Alignment = Alignment.Middle
                 thisNodeB.InLinkable = False
                 thisNodeB.OutLinkable = False
                 thisNodeB.FillColor = Color.Empty

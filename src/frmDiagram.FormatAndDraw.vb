@@ -192,8 +192,7 @@ Partial Public Class frmDiagram
                 tbbEntity.Checked = False
                 Me.Allow = False
                 Me.AddFlow1.CanDrawNode = False
-                ' The integer 1 converts to True, which checks the default mode item.
-                mnuDefaultMode.Checked = 1
+                mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
                 ' Clearing all tools first keeps just one tool checked in the menu and one in the
@@ -219,7 +218,7 @@ Partial Public Class frmDiagram
                 tbbProcess.Checked = False
                 Me.Allow = False
                 Me.AddFlow1.CandrawNode = False
-                mnuDefaultMode.Checked = 1
+                mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
                 Me.NoDrawElementsMNU()
@@ -242,7 +241,7 @@ Partial Public Class frmDiagram
                 tbbstate.Checked = False
                 Me.Allow = False
                 Me.AddFlow1.CandrawNode = False
-                mnuDefaultMode.Checked = 1
+                mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
                 Me.NoDrawElementsMNU()
@@ -266,7 +265,7 @@ Partial Public Class frmDiagram
                 tbbFlow.Checked = False
                 Me.Allow = False
                 Me.AddFlow1.CandrawLink = False
-                mnuDefaultMode.Checked = 1
+                mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
                 Me.NoDrawElementsMNU()
@@ -289,7 +288,7 @@ Partial Public Class frmDiagram
                 tbbTransition.Checked = False
                 Me.Allow = False
                 Me.AddFlow1.CanDrawLink = False
-                mnuDefaultMode.Checked = 1
+                mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
                 Me.NoDrawElementsMNU()
@@ -313,7 +312,7 @@ Partial Public Class frmDiagram
                 tbbSplitMerge.Checked = False
                 Me.Allow = False
                 Me.AddFlow1.CanDrawNode = False
-                mnuDefaultMode.Checked = 1
+                mnuDefaultMode.Checked = True
                 Me.Drawmode = False
             Else
                 Me.NoDrawElementsMNU()
@@ -336,7 +335,7 @@ Partial Public Class frmDiagram
                 tbbopCF.Checked = False
                 Me.Allow = False
                 Me.AddFlow1.CanDrawNode = False
-                mnuDefaultMode.Checked = 1
+                mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
                 Me.NoDrawElementsMNU()
@@ -360,7 +359,7 @@ Partial Public Class frmDiagram
                 tbbopCT.Checked = False
                 Me.Allow = False
                 Me.AddFlow1.CanDrawNode = False
-                mnuDefaultMode.Checked = 1
+                mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
                 Me.NoDrawElementsMNU()
@@ -420,11 +419,10 @@ Partial Public Class frmDiagram
             Me.AddFlow1.MouseAction = CType(1, Lassalle.Flow.MouseAction)
             Me.AddFlow1.CanDrawNode = True
             Me.AddFlow1.CanDrawLink = True
-            ' The integer 0 converts to False, which unchecks the default mode item.
-            mnuDefaultMode.Checked = 0
+            mnuDefaultMode.Checked = False
         End If
-        mnuSelectMode.Checked = (AddFlow1.MouseAction = CType(2, Lassalle.Flow.MouseAction))
-        mnuZoomRectangle.Checked = (AddFlow1.MouseAction = CType(5, Lassalle.Flow.MouseAction))
+        mnuSelectMode.Checked = (AddFlow1.MouseAction = MouseAction.Select)
+        mnuZoomRectangle.Checked = (AddFlow1.MouseAction = MouseAction.ZoomCrop)
     End Sub
 
     ''' <summary>

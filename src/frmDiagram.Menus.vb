@@ -135,35 +135,33 @@ Partial Public Class frmDiagram
         interior4.Add(New [Area](True, Color.Black, Alignment.SoftlyInside))
         AddFlow1.Interiors.Add(interior4)
 
-        ' Toolbar buttons are hidden by position in tbrMain.Items. Adding, removing or moving a
-        ' toolbar item shifts these indexes and hides the wrong buttons.
         Select Case DiaTypek
             Case "cd"
-                tbrMain.Items.Item(13).Visible = False
-                tbrMain.Items.Item(15).Visible = False
-                tbrMain.Items.Item(16).Visible = False
-                tbrMain.Items.Item(17).Visible = False
-                tbrMain.Items.Item(18).Visible = False
+                tbbState.Visible = False
+                tbbTransition.Visible = False
+                tbbSplitMerge.Visible = False
+                tbbopCF.Visible = False
+                tbbopCT.Visible = False
                 mnuDrawState.Enabled = False
                 mnuDrawTransition.Enabled = False
                 mnuDrawSplitMerge.Enabled = False
                 mnuDrawopCF.Enabled = False
                 mnuDrawopCT.Enabled = False
             Case "fd"
-                tbrMain.Items.Item(11).Visible = False
-                tbrMain.Items.Item(13).Visible = False
-                tbrMain.Items.Item(15).Visible = False
-                tbrMain.Items.Item(18).Visible = False
+                tbbEntity.Visible = False
+                tbbState.Visible = False
+                tbbTransition.Visible = False
+                tbbopCT.Visible = False
                 mnuDrawEntity.Enabled = False
                 mnuDrawState.Enabled = False
                 mnuDrawTransition.Enabled = False
                 mnuDrawopCT.Enabled = False
             Case "sc"
-                tbrMain.Items.Item(11).Visible = False
-                tbrMain.Items.Item(12).Visible = False
-                tbrMain.Items.Item(14).Visible = False
-                tbrMain.Items.Item(16).Visible = False
-                tbrMain.Items.Item(17).Visible = False
+                tbbEntity.Visible = False
+                tbbProcess.Visible = False
+                tbbFlow.Visible = False
+                tbbSplitMerge.Visible = False
+                tbbopCF.Visible = False
                 mnuDrawEntity.Enabled = False
                 mnuDrawProcess.Enabled = False
                 mnuDrawFlow.Enabled = False
@@ -280,7 +278,7 @@ Partial Public Class frmDiagram
 
             Dim MButton As DialogResult
 
-            MButton = MessageBox.Show("The diagram has changed." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Do you want to save the changes?", "Save the changes", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation)
+            MButton = MessageBox.Show("The diagram has changed." & vbCrLf & vbCrLf & "Do you want to save the changes?", "Save the changes", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation)
 
             Select Case MButton
 
@@ -406,7 +404,7 @@ Partial Public Class frmDiagram
         ' text shorter than four characters runs no iterations. Only the first separator is
         ' recorded, and any later separators stay inside the body.
         For i As Integer = 0 To nodoprincipal.Text.Length - 1 - 3
-            If nodoprincipal.Text(i) & nodoprincipal.Text(i + 1) & nodoprincipal.Text(i + 2) & nodoprincipal.Text(i + 3) = Chr(13) & Chr(10) & Chr(13) & Chr(10) Then
+            If nodoprincipal.Text(i) & nodoprincipal.Text(i + 1) & nodoprincipal.Text(i + 2) & nodoprincipal.Text(i + 3) = vbCrLf & vbCrLf Then
                 Select Case cont
                     Case 1
                         posini = i
@@ -439,7 +437,7 @@ Partial Public Class frmDiagram
             ' A blank name on OK falls back to the name the dialog opened with, so the node label
             ' is never cleared through this dialog.
             If dialogue.txtField1.Text = "" Then dialogue.txtField1.Text = texto
-            nodoprincipal.Text = dialogue.txtField1.Text & Chr(13) & Chr(10) & Chr(13) & Chr(10) & dialogue.txtField2.Text
+            nodoprincipal.Text = dialogue.txtField1.Text & vbCrLf & vbCrLf & dialogue.txtField2.Text
         End If
 
     End Sub
@@ -460,7 +458,7 @@ Partial Public Class frmDiagram
         ' Process text has three parts separated by CRLF CRLF. Example: "P1" CRLF CRLF "in" CRLF
         ' CRLF "out" gives posini 2, posini2 8, texto "P1", texto2 "in" and texto3 "out".
         For i As Integer = 0 To nodoprincipal.Text.Length - 1 - 3
-            If nodoprincipal.Text(i) & nodoprincipal.Text(i + 1) & nodoprincipal.Text(i + 2) & nodoprincipal.Text(i + 3) = Chr(13) & Chr(10) & Chr(13) & Chr(10) Then
+            If nodoprincipal.Text(i) & nodoprincipal.Text(i + 1) & nodoprincipal.Text(i + 2) & nodoprincipal.Text(i + 3) = vbCrLf & vbCrLf Then
                 Select Case cont
                     Case 1
                         posini = i
@@ -511,7 +509,7 @@ Partial Public Class frmDiagram
 
         If dialogue.DialogResult = Windows.Forms.DialogResult.OK Then
             If dialogue.txtField1.Text = "" Then dialogue.txtField1.Text = texto
-            nodoprincipal.Text = dialogue.txtField1.Text & Chr(13) & Chr(10) & Chr(13) & Chr(10) & dialogue.txtField2.Text & Chr(13) & Chr(10) & Chr(13) & Chr(10) & dialogue.txtField3.Text
+            nodoprincipal.Text = dialogue.txtField1.Text & vbCrLf & vbCrLf & dialogue.txtField2.Text & vbCrLf & vbCrLf & dialogue.txtField3.Text
         End If
 
     End Sub
@@ -530,7 +528,7 @@ Partial Public Class frmDiagram
         Dim texto3 As String = ""
         Dim posini As Integer = nodoprincipal.Text.Length
         For i As Integer = 0 To nodoprincipal.Text.Length - 1 - 3
-            If nodoprincipal.Text(i) & nodoprincipal.Text(i + 1) & nodoprincipal.Text(i + 2) & nodoprincipal.Text(i + 3) = Chr(13) & Chr(10) & Chr(13) & Chr(10) Then
+            If nodoprincipal.Text(i) & nodoprincipal.Text(i + 1) & nodoprincipal.Text(i + 2) & nodoprincipal.Text(i + 3) = vbCrLf & vbCrLf Then
                 Select Case cont
                     Case 1
                         posini = i
@@ -556,7 +554,7 @@ Partial Public Class frmDiagram
         dialogue.ShowDialog(Me)
         If dialogue.DialogResult = Windows.Forms.DialogResult.OK Then
             If dialogue.txtField1.Text = "" Then dialogue.txtField1.Text = texto
-            nodoprincipal.Text = dialogue.txtField1.Text & Chr(13) & Chr(10) & Chr(13) & Chr(10) & dialogue.txtField2.Text
+            nodoprincipal.Text = dialogue.txtField1.Text & vbCrLf & vbCrLf & dialogue.txtField2.Text
         End If
 
     End Sub
