@@ -48,7 +48,7 @@ Module Globals
     Public RealDoubleClick As String = "True"
 
 
-    Public Witch As String = ""
+    Public Which As String = ""
     Public SaveModelDia As Boolean = False
 
     Public TypeOfFD As String = "FD" 'FD =   Zielausprägungen werden vom Top-Element zum Bottom-Element verteilt. 

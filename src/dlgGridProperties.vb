@@ -21,7 +21,7 @@ Public Class dlgGridProperties
     ''' <summary>
     ''' Grid must be set before the form is shown, because Load reads it straight away.
     ''' </summary>
-    Private Sub frmGridProperties_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgGridProperties_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim GridProperty As GridStyle
 
         chkGridShow.Checked = Me.Grid.Draw

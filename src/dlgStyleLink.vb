@@ -23,7 +23,7 @@ Public Class dlgStyleLink
     ''' <summary>
     ''' DefLinkProp must be set before the form is shown, because every step here reads it.
     ''' </summary>
-    Private Sub dlgModelStyleProcess_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgStyleLink_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Initialize jump combobox
         Dim j As Jump
         For Each j In [Enum].GetValues(DefLinkProp.Jump.GetType)
@@ -53,7 +53,7 @@ Public Class dlgStyleLink
     ''' <summary>
     ''' btnSLOk has DialogResult OK, so the form closes after this runs; Cancel writes nothing back.
     ''' </summary>
-    Private Sub btnMspOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSLOk.Click
+    Private Sub btnSLOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSLOk.Click
         ' The combo index is written back as the enum value, so items must stay in GetValues order
         ' and the enum values must run 0, 1, 2… without gaps.
         If DefLinkProp.Jump <> cboJump.SelectedIndex Then DefLinkProp.Jump = cboJump.SelectedIndex

@@ -2,7 +2,7 @@ Imports Lassalle.Flow
 
 Partial Public Class dlgStyleNode
 
-    Private m_ModelStyleProcess As DefNode
+    Private m_DefNodeProp As DefNode
 
     Public Sub New()
         MyBase.New()
@@ -16,10 +16,10 @@ Partial Public Class dlgStyleNode
     ''' </summary>
     Public Property DefNodeProp() As DefNode
         Get
-            Return Me.m_ModelStyleProcess
+            Return Me.m_DefNodeProp
         End Get
         Set(ByVal Value As DefNode)
-            Me.m_ModelStyleProcess = Value
+            Me.m_DefNodeProp = Value
         End Set
     End Property
 
@@ -27,7 +27,7 @@ Partial Public Class dlgStyleNode
     ''' DefNodeProp must be set before the form is shown. Items hold the ToString names, which is
     ''' what lets SelectedItem find the current value.
     ''' </summary>
-    Private Sub dlgModelStyleProcess_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgStyleNode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim types1 As System.Collections.IEnumerator = _
             System.Enum.GetValues(Me.DefNodeProp.DashStyle.GetType()).GetEnumerator
         Do While types1.MoveNext
@@ -66,7 +66,7 @@ Partial Public Class dlgStyleNode
     ''' This runs before the form closes with the DialogResult.OK set on the button. Each value is
     ''' copied only when it differs.
     ''' </summary>
-    Private Sub btnMspOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSNOk.Click
+    Private Sub btnSNOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSNOk.Click
         ' The list index is cast straight to the enum, so the combo items must stay in
         ' Enum.GetValues order and the enum values must run 0, 1, 2 without gaps. Sorting or
         ' filtering the list would write the wrong style.

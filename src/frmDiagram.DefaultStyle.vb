@@ -25,7 +25,7 @@ Partial Public Class frmDiagram
     ''' those fields hold the defaults of the last item styled. Any code that reads them as the
     ''' current user choice sees these values instead.
     ''' </summary>
-    Sub RefreshStyleDefD()
+    Sub ResetDefaultStyle()
         Dim s As String = ""
         Dim Item As Item
         Dim Link As Link

@@ -16,37 +16,36 @@ Partial Public Class frmDiagram
 
         ' Depending on Item Clicked, it displays the DialogBox
 
-        Dim g As Link
-        Dim FromNode, ToNode As Node
-        Dim _item As Item = AddFlow1.SelectedItem
-        For Each _item In AddFlow1.SelectedItems
+        Dim li As Link
+        Dim ConditionLabel, ActionLabel As Node
+        Dim itm As Item
+        For Each itm In AddFlow1.SelectedItems
             ' A node without a parent link (a state or a connector) is passed over.
-            If TypeOf _item Is Node AndAlso DirectCast(_item, Node).Parent IsNot Nothing Then
-                FromNode = DirectCast(_item, Node)
+            If TypeOf itm Is Node AndAlso DirectCast(itm, Node).Parent IsNot Nothing Then
                 ' The selected node's Parent is cast to Link. DirectCast throws if the parent is
                 ' anything else.
-                g = DirectCast(FromNode.Parent, Link)
+                li = DirectCast(DirectCast(itm, Node).Parent, Link)
                 ' Selects the parent link, so the link rather than the node is what stays selected
                 ' while the dialog is open.
-                AddFlow1.SelectedItem = g 'DEVFLOW3.0
-                ' The link's first child is used as the from node and the second as the to node.
+                AddFlow1.SelectedItem = li
+                ' The link's first child is its condition label and the second its action label.
                 ' The link must have at least two children.
-                FromNode = g.Children(0)
-                ToNode = g.Children(1)
+                ConditionLabel = li.Children(0)
+                ActionLabel = li.Children(1)
                 ' Only the first node or link found in the selection is used. Any other selected
                 ' items are ignored.
                 Exit For
-            ElseIf TypeOf _item Is Link Then
-                g = DirectCast(_item, Link)
-                FromNode = g.Children(0)
-                ToNode = g.Children(1)
+            ElseIf TypeOf itm Is Link Then
+                li = DirectCast(itm, Link)
+                ConditionLabel = li.Children(0)
+                ActionLabel = li.Children(1)
                 Exit For
             End If
         Next
 
         ' Reached when nothing is selected, or when no selected item is a Link or a node on one.
         ' No dialog is shown in that case.
-        If g Is Nothing Then
+        If li Is Nothing Then
             Exit Sub
         End If
 
@@ -55,31 +54,31 @@ Partial Public Class frmDiagram
         ' The dialog is given the result of Clone rather than AddFlow1.DefLinkProp itself. The
         ' selected link's current settings are then laid over it.
         dlgStyle.DefLinkProp = AddFlow1.DefLinkProp.Clone
-        dlgStyle.DefLinkProp.Jump = g.Jump
-        dlgStyle.DefLinkProp.Line.RoundedCorner = g.Line.RoundedCorner
-        dlgStyle.DefLinkProp.DashStyle = g.DashStyle
-        dlgStyle.DefLinkProp.DrawWidth = g.DrawWidth
-        dlgStyle.DefLinkProp.DrawColor = g.DrawColor
-        ' TextColor and Font are each set twice. ToNode's values are assigned last, so they are
+        dlgStyle.DefLinkProp.Jump = li.Jump
+        dlgStyle.DefLinkProp.Line.RoundedCorner = li.Line.RoundedCorner
+        dlgStyle.DefLinkProp.DashStyle = li.DashStyle
+        dlgStyle.DefLinkProp.DrawWidth = li.DrawWidth
+        dlgStyle.DefLinkProp.DrawColor = li.DrawColor
+        ' TextColor and Font are each set twice. ActionLabel's values are assigned last, so they are
         ' what the dialog opens with.
-        dlgStyle.DefLinkProp.TextColor = FromNode.TextColor
-        dlgStyle.DefLinkProp.Font = FromNode.Font
-        dlgStyle.DefLinkProp.TextColor = ToNode.TextColor
-        dlgStyle.DefLinkProp.Font = ToNode.Font
+        dlgStyle.DefLinkProp.TextColor = ConditionLabel.TextColor
+        dlgStyle.DefLinkProp.Font = ConditionLabel.Font
+        dlgStyle.DefLinkProp.TextColor = ActionLabel.TextColor
+        dlgStyle.DefLinkProp.Font = ActionLabel.Font
 
-        ' Changes are applied only on OK. Any other result leaves the link and its end nodes
+        ' Changes are applied only on OK. Any other result leaves the link and its labels
         ' untouched.
         If dlgStyle.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            g.Jump = dlgStyle.DefLinkProp.Jump
-            g.Line.RoundedCorner = dlgStyle.DefLinkProp.Line.RoundedCorner
-            g.DashStyle = dlgStyle.DefLinkProp.DashStyle
-            g.DrawWidth = dlgStyle.DefLinkProp.DrawWidth
-            g.DrawColor = dlgStyle.DefLinkProp.DrawColor
-            ' Both end nodes receive the same text color and font from the dialog.
-            FromNode.TextColor = dlgStyle.DefLinkProp.TextColor
-            FromNode.Font = dlgStyle.DefLinkProp.Font
-            ToNode.TextColor = dlgStyle.DefLinkProp.TextColor
-            ToNode.Font = dlgStyle.DefLinkProp.Font
+            li.Jump = dlgStyle.DefLinkProp.Jump
+            li.Line.RoundedCorner = dlgStyle.DefLinkProp.Line.RoundedCorner
+            li.DashStyle = dlgStyle.DefLinkProp.DashStyle
+            li.DrawWidth = dlgStyle.DefLinkProp.DrawWidth
+            li.DrawColor = dlgStyle.DefLinkProp.DrawColor
+            ' Both labels receive the same text color and font from the dialog.
+            ConditionLabel.TextColor = dlgStyle.DefLinkProp.TextColor
+            ConditionLabel.Font = dlgStyle.DefLinkProp.Font
+            ActionLabel.TextColor = dlgStyle.DefLinkProp.TextColor
+            ActionLabel.Font = dlgStyle.DefLinkProp.Font
 
         End If
         dlgStyle.Dispose()
@@ -87,25 +86,25 @@ Partial Public Class frmDiagram
     End Sub
     '
     Private Sub mnuFormatResetE_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFormatResetE.Click
-        ' Every reset item, whatever its letter, calls the same RefreshStyleDefD.
-        Me.RefreshStyleDefD()
+        ' Every reset item, whatever its letter, calls the same ResetDefaultStyle.
+        Me.ResetDefaultStyle()
     End Sub
     '
     Private Sub mnuFormatResetP_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFormatResetP.Click
-        Me.RefreshStyleDefD()
+        Me.ResetDefaultStyle()
 
     End Sub
     '
     Private Sub mnuFormatResetS_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFormatResetS.Click
-        Me.RefreshStyleDefD()
+        Me.ResetDefaultStyle()
     End Sub
     '
     Private Sub mnuFormatResetF_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFormatResetF.Click
-        Me.RefreshStyleDefD()
+        Me.ResetDefaultStyle()
     End Sub
     '
     Private Sub mnuFormatResetT_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFormatResetT.Click
-        Me.RefreshStyleDefD()
+        Me.ResetDefaultStyle()
     End Sub
 
     Private Sub mnuEntityStyle_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuEntityStyle.Click

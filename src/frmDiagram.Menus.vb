@@ -169,7 +169,7 @@ Partial Public Class frmDiagram
                 mnuDrawopCF.Enabled = False
         End Select
 
-        imindex()
+        MarkLinkLabels()
 
         tbrMain.BackColor = SystemColors.ControlLight
 

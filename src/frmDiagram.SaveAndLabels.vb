@@ -11,7 +11,7 @@ Partial Public Class frmDiagram
     ''' <summary>
     ''' Calling this again gives the same result, since a fixed value is assigned.
     ''' </summary>
-    Private Sub imindex()
+    Private Sub MarkLinkLabels()
         Dim flowItem As Lassalle.Flow.Item
         For Each flowItem In AddFlow1.Items
             If TypeOf (flowItem) Is Lassalle.Flow.Node Then

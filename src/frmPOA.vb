@@ -86,7 +86,7 @@ Public Class frmPOA
         Globals.TVOpen = ""
 
         Globals.RealDoubleClick = "True"
-        Globals.Witch = ""
+        Globals.Which = ""
         Globals.SaveModelDia = False
 
         Application.EnableVisualStyles()
@@ -103,8 +103,7 @@ Public Class frmPOA
 
 #Region " Menu - File "
     Public Sub mnuDiaNewMdi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDiaNewMdi.Click
-        Dim NewDiaWin As MdiClient
-        NewDiaWin = CreateDia()
+        CreateDia()
     End Sub
 
     ''' <summary>
@@ -114,47 +113,45 @@ Public Class frmPOA
     ''' </summary>
     Private Function CreateDia() As MdiClient
         Dim f As New frmDiagram
-        Dim y = New dlgNewDiagram
-        Dim ua As DialogResult
-        ' Globals.Witch limits the dialog to one diagram kind. It is cleared inside the branch, so
+        Dim dlg As New dlgNewDiagram
+        ' Globals.Which limits the dialog to one diagram kind. It is cleared inside the branch, so
         ' the limit applies to this one call only.
-        If Globals.Witch = "fd" Then
-            y.TabPage1.Enabled = True
-            y.TabPage2.Enabled = False
-            y.TabPage1.Select()
-            y.TabControl1.SelectedIndex = 0
-            y.chkContextDiagram.Enabled = False
-            Globals.Witch = ""
+        If Globals.Which = "fd" Then
+            dlg.TabPage1.Enabled = True
+            dlg.TabPage2.Enabled = False
+            dlg.TabPage1.Select()
+            dlg.TabControl1.SelectedIndex = 0
+            dlg.chkContextDiagram.Enabled = False
+            Globals.Which = ""
         End If
 
-        If Globals.Witch = "sc" Then
-            y.TabPage1.Enabled = False
-            y.TabPage2.Enabled = True
-            y.TabPage2.Select()
-            y.TabControl1.SelectedIndex = 1
-            Globals.Witch = ""
+        If Globals.Which = "sc" Then
+            dlg.TabPage1.Enabled = False
+            dlg.TabPage2.Enabled = True
+            dlg.TabPage2.Select()
+            dlg.TabControl1.SelectedIndex = 1
+            Globals.Which = ""
         End If
 
-        y.ShowDialog()
+        dlg.ShowDialog()
 
-        ua = y.DialogResult
         ' On cancel no window opens, and DType and DName keep their previous values.
-        If ua = Windows.Forms.DialogResult.OK Then
+        If dlg.DialogResult = Windows.Forms.DialogResult.OK Then
 
             ' Context and flow diagrams share the flow tab and its name box; only the checkbox
             ' tells them apart ("cd" or "fd").
-            If y.TabControl1.SelectedTab Is y.TabPage1 Then
-                Select Case y.chkContextDiagram.Checked
+            If dlg.TabControl1.SelectedTab Is dlg.TabPage1 Then
+                Select Case dlg.chkContextDiagram.Checked
                     Case True
                         DType = "cd"
-                        DName = y.txtDiaNewNameFD.Text
+                        DName = dlg.txtDiaNewNameFD.Text
                     Case False
                         DType = "fd"
-                        DName = y.txtDiaNewNameFD.Text
+                        DName = dlg.txtDiaNewNameFD.Text
                 End Select
             Else
                 DType = "sc"
-                DName = y.txtDiaNewNameSC.Text
+                DName = dlg.txtDiaNewNameSC.Text
             End If
 
             f.Text = "new"
@@ -164,29 +161,28 @@ Public Class frmPOA
 
         Else
         End If
-        y.Dispose()
+        dlg.Dispose()
 
     End Function
 
     Public Sub mnuDiaOpenMdi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDiaOpenMdi.Click
-        Dim p As New OpenFileDialog
-        p.InitialDirectory = Application.StartupPath
-        p.Filter = "AddFlow Diagrams(*.xml)|*.xml|All Files(*.*)|*.*"
-        p.FileName = "*.xml"
-        If p.ShowDialog = Windows.Forms.DialogResult.OK Then
+        Dim dlg As New OpenFileDialog
+        dlg.InitialDirectory = Application.StartupPath
+        dlg.Filter = "AddFlow Diagrams(*.xml)|*.xml|All Files(*.*)|*.*"
+        dlg.FileName = "*.xml"
+        If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
 
             ' DName holds the full path and becomes the child window title. DType is left as it
             ' was.
-            DName = p.FileName
+            DName = dlg.FileName
 
-            Dim NewDiaWin As MdiClient
-            NewDiaWin = CreateDiaTemp()
+            OpenDia()
 
 
         End If
     End Sub
 
-    Private Function CreateDiaTemp() As MdiClient
+    Private Function OpenDia() As MdiClient
         Dim f As New frmDiagram
 
         f.Text = DName
