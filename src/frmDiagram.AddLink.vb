@@ -409,7 +409,7 @@ Partial Public Class frmDiagram
         Dim myitem As Lassalle.Flow.Item = AddFlow1.SelectedItem
         If TypeOf (myitem) Is Node Then
             Dim myNode As Lassalle.Flow.Node = CType(myitem, Node)
-            If Val(myNode.ImageIndex) = -5 Then
+            If myNode.ImageIndex = -5 Then
                 Dim ThisLink = CType(myNode.Parent, Link)
                 ThisLink.Selected = True
                 ' In "sc", picking the first label removes the second from the selection. Picking

@@ -90,7 +90,7 @@ Partial Public Class frmDiagram
             Dlg.txtField1.Text = Chr(CharNumber)
             Dlg.ShowDialog(Me)
             If Dlg.DialogResult = Windows.Forms.DialogResult.OK Then
-                Dim Nodo As Node = AddFlow1.Nodes.Add(e.Location.X, e.Location.Y, CSng(81), CSng(81))
+                Dim Nodo As Node = AddFlow1.Nodes.Add(e.Location.X, e.Location.Y, 81, 81)
                 Nodo.InteriorIndex = 0
                 ' The text layout is the letter, a blank line, then the name. The letter scan
                 ' depends on the letter being first.
@@ -192,13 +192,13 @@ Partial Public Class frmDiagram
             Dlg.txtField1.Text = ProcessNumber
             Dlg.ShowDialog(Me)
             If Dlg.DialogResult = Windows.Forms.DialogResult.OK Then
-                Dim Nodo As New Node
+                Dim Nodo As Node
                 If DiaTypek = "cd" Then
                     ' A context-diagram process is drawn larger (113 square) than a process in
                     ' other diagrams (81 by 97).
-                    Nodo = AddFlow1.Nodes.Add(e.Location.X, e.Location.Y, CSng(113), CSng(113))
+                    Nodo = AddFlow1.Nodes.Add(e.Location.X, e.Location.Y, 113, 113)
                 Else
-                    Nodo = AddFlow1.Nodes.Add(e.Location.X, e.Location.Y, CSng(81), CSng(97))
+                    Nodo = AddFlow1.Nodes.Add(e.Location.X, e.Location.Y, 81, 97)
                 End If
                 ' The interior depends on whether the third field was filled in. It is 1 when that
                 ' field is empty and 2 otherwise.
@@ -277,7 +277,7 @@ Partial Public Class frmDiagram
             Dlg.txtField1.Text = StateNumber
             Dlg.ShowDialog(Me)
             If Dlg.DialogResult = Windows.Forms.DialogResult.OK Then
-                Dim Nodo As Node = AddFlow1.Nodes.Add(e.Location.X, e.Location.Y, CSng(129), CSng(65))
+                Dim Nodo As Node = AddFlow1.Nodes.Add(e.Location.X, e.Location.Y, 129, 65)
                 Nodo.InteriorIndex = 3
                 Nodo.Text = Dlg.txtField1.Text & vbCrLf & vbCrLf & Dlg.txtField2.Text
                 fontname = "Arial"
@@ -324,7 +324,7 @@ Partial Public Class frmDiagram
             If PosCreaY - 8 < 0 Then PosCreaY = 8
             ' A 17 by 17 node is centred on the click, offset by 8. The clamp keeps its top-left
             ' corner at 0 or more. A click at (5, 30) puts the node at (0, 22).
-            Dim Nodo As Node = AddFlow1.Nodes.Add(CSng(PosCreaX - 8), CSng(PosCreaY - 8), CSng(17), CSng(17))
+            Dim Nodo As Node = AddFlow1.Nodes.Add(PosCreaX - 8, PosCreaY - 8, 17, 17)
             Nodo.Selected = True
             ' Fixed size. Non-sizeable nodes are also skipped by the entity and state numbering
             ' scans.
@@ -338,7 +338,7 @@ Partial Public Class frmDiagram
             e.Cancel.Cancel = True
             If PosCreaX - 8 < 0 Then PosCreaX = 8
             If PosCreaY - 8 < 0 Then PosCreaY = 8
-            Dim Nodo As Node = AddFlow1.Nodes.Add(CSng(PosCreaX - 8), CSng(PosCreaY - 8), CSng(17), CSng(17))
+            Dim Nodo As Node = AddFlow1.Nodes.Add(PosCreaX - 8, PosCreaY - 8, 17, 17)
             Nodo.DrawColor = DrawColor
             Nodo.FillColor = Color.LightGray
             Nodo.Selected = True
@@ -352,7 +352,7 @@ Partial Public Class frmDiagram
             e.Cancel.Cancel = True
             If PosCreaX - 8 < 0 Then PosCreaX = 8
             If PosCreaY - 8 < 0 Then PosCreaY = 8
-            Dim Nodo As Node = AddFlow1.Nodes.Add(CSng(PosCreaX - 8), CSng(PosCreaY - 8), CSng(17), CSng(17))
+            Dim Nodo As Node = AddFlow1.Nodes.Add(PosCreaX - 8, PosCreaY - 8, 17, 17)
             Nodo.DrawColor = DrawColor
             Nodo.FillColor = Color.LightGray
             Nodo.Selected = True

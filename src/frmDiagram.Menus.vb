@@ -398,7 +398,6 @@ Partial Public Class frmDiagram
         Dim cont As Integer = 1
         Dim texto As String = ""
         Dim texto2 As String = ""
-        Dim texto3 As String = ""
         Dim posini As Integer = nodoprincipal.Text.Length
         ' Node text is "name" CRLF CRLF "body". The loop bound of Length-4 keeps i+3 in range, so
         ' text shorter than four characters runs no iterations. Only the first separator is
@@ -417,8 +416,6 @@ Partial Public Class frmDiagram
             End If
         Next
 
-        Dim pos1 As Integer
-        pos1 = nodoprincipal.Text.Length
         ' Example: "Customer" CRLF CRLF "id, name" gives posini 8, texto "Customer", and texto2
         ' from index 12, "id, name". Text without a separator leaves posini at the text's
         ' length, so it all goes to the name field.
@@ -452,7 +449,6 @@ Partial Public Class frmDiagram
         Dim texto As String = ""
         Dim texto2 As String = ""
         Dim texto3 As String = ""
-        Dim texto4 As String = ""
         Dim posini As Integer = nodoprincipal.Text.Length
         Dim posini2 As Integer = nodoprincipal.Text.Length
         ' Process text has three parts separated by CRLF CRLF. Example: "P1" CRLF CRLF "in" CRLF
@@ -479,9 +475,7 @@ Partial Public Class frmDiagram
             texto2 += nodoprincipal.Text(i)
         Next
 
-        Dim pos1 As Integer
-        pos1 = nodoprincipal.Text.Length
-        For i As Integer = posini2 + 4 To pos1 - 1
+        For i As Integer = posini2 + 4 To nodoprincipal.Text.Length - 1
             texto3 += nodoprincipal.Text(i)
         Next
 
@@ -525,7 +519,6 @@ Partial Public Class frmDiagram
         Dim cont As Integer = 1
         Dim texto As String = ""
         Dim texto2 As String = ""
-        Dim texto3 As String = ""
         Dim posini As Integer = nodoprincipal.Text.Length
         For i As Integer = 0 To nodoprincipal.Text.Length - 1 - 3
             If nodoprincipal.Text(i) & nodoprincipal.Text(i + 1) & nodoprincipal.Text(i + 2) & nodoprincipal.Text(i + 3) = vbCrLf & vbCrLf Then
@@ -539,8 +532,6 @@ Partial Public Class frmDiagram
             End If
         Next
 
-        Dim pos1 As Integer
-        pos1 = nodoprincipal.Text.Length
         For i As Integer = 0 To posini - 1
             texto += nodoprincipal.Text(i)
         Next
@@ -582,7 +573,7 @@ x1:
         Dim dialogue As New dlgSpecificationFlow
 
         ' The flow text lives in the link's first child node, not on the link itself.
-        dialogue.txtField1.Text = (ligadura.Children(0).Text)
+        dialogue.txtField1.Text = ligadura.Children(0).Text
         dialogue.ShowDialog(Me)
         If dialogue.DialogResult = Windows.Forms.DialogResult.OK Then
             ligadura.Children(0).Text = dialogue.txtField1.Text
@@ -612,8 +603,8 @@ x1:
         ' Transition labels carry a three-character prefix: "c: " on child 0 for the condition and
         ' "a: " on child 1 for the action. Substring(3) strips it, for example "c: x>0" becomes
         ' "x>0". A label shorter than three characters throws ArgumentOutOfRangeException.
-        dialogue.txtField2.Text = (ligadura.Children(0).Text.Substring(3))
-        dialogue.txtField3.Text = (ligadura.Children(1).Text.Substring(3))
+        dialogue.txtField2.Text = ligadura.Children(0).Text.Substring(3)
+        dialogue.txtField3.Text = ligadura.Children(1).Text.Substring(3)
         dialogue.ShowDialog(Me)
         If dialogue.DialogResult = Windows.Forms.DialogResult.OK Then
             ' The prefixes are added back so that the Substring(3) above reads the same text the
