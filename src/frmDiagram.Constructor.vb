@@ -1,5 +1,4 @@
-Imports Lassalle.flow
-Imports Lassalle.WFC
+Imports Lassalle.Flow
 Imports Lassalle.PrnFlow
 
 Partial Public Class frmDiagram

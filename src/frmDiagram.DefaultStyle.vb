@@ -41,7 +41,7 @@ Partial Public Class frmDiagram
                 ' node. A Rectangle is not a HalfEllipse, and the two HalfEllipse blocks need
                 ' different DiaTypek values. And is used rather than AndAlso, so every operand is
                 ' evaluated even when an earlier one is False.
-                If Node.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And Node.XSizeable = True And Node.ImageIndex > -5 Then 'DDTypes
+                If Node.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And Node.XSizeable = True And Node.ImageIndex > -5 Then
                     ' shadowstyle is 1 in this block and 0 in the other two, so entities in fd and cd
                     ' diagrams are the only nodes here given a non-zero shadow style.
                     dashstyle = 0 : drawwidth = 1 : shadowstyle = 1 : fillcolor = -2894893
@@ -89,7 +89,7 @@ Partial Public Class frmDiagram
                 End If
                 ' Rectangles are reset whatever DiaTypek is, unlike the two HalfEllipse blocks,
                 ' which depend on the diagram type.
-                If Node.Shape.Style = ShapeStyle.Rectangle Then 'DDTypes
+                If Node.Shape.Style = ShapeStyle.Rectangle Then
                     dashstyle = 0 : drawwidth = 1 : shadowstyle = 0 : fillcolor = -5570646
                     drawcolor = -16777216 : textcolor = -16777216 : shadowcolor = -8355712
                     fontname = "Arial" : fontsize = 9
@@ -126,7 +126,7 @@ Partial Public Class frmDiagram
                 End If
                 ' The same HalfEllipse test as the fd and cd block, but for sc diagrams. Only fillcolor
                 ' and shadowstyle differ, and the templates updated are in group 3.
-                If Node.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And Node.XSizeable = True And Node.ImageIndex > -5 Then 'DDTypes
+                If Node.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And Node.XSizeable = True And Node.ImageIndex > -5 Then
                     dashstyle = 0 : drawwidth = 1 : shadowstyle = 0 : fillcolor = -5581313
                     drawcolor = -16777216 : textcolor = -16777216 : shadowcolor = -8355712
                     fontname = "Arial" : fontsize = 9
@@ -169,7 +169,6 @@ Partial Public Class frmDiagram
                 ' fd and cd links share one default set. Jump is 2 and rounded corners are on, and
                 ' only the first text child is restyled.
                 If DiaTypek = "fd" Or DiaTypek = "cd" Then
-                    'DDTypes
                     jump1 = 2 : roundedcorner = 1 : dashstyle = 0 : drawwidth = 1
                     drawcolor = -16777216 : textcolor = -16777216
                     fontname = "Arial" : fontsize = 9

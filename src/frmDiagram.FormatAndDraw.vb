@@ -178,7 +178,7 @@ Partial Public Class frmDiagram
     ''' Otherwise it moves the check from the other tool to this one while staying in draw mode.
     ''' </summary>
     Private Sub entity()
-        If Not Drawmode Then
+        If Not DrawMode Then
             Me.mnuDrawMode()
             Me.mnuDrawEntity.Checked = True
             tbbEntity.Checked = True
@@ -206,7 +206,7 @@ Partial Public Class frmDiagram
     End Sub
 
     Private Sub process()
-        If Not Drawmode Then
+        If Not DrawMode Then
             Me.mnuDrawMode()
             Me.mnuDrawProcess.Checked = True
             tbbProcess.Checked = True
@@ -216,7 +216,7 @@ Partial Public Class frmDiagram
                 Me.mnuDrawProcess.Checked = False
                 tbbProcess.Checked = False
                 Me.Allow = False
-                Me.AddFlow1.CandrawNode = False
+                Me.AddFlow1.CanDrawNode = False
                 mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
@@ -229,7 +229,7 @@ Partial Public Class frmDiagram
         End If
     End Sub
     Private Sub state()
-        If Not Drawmode Then
+        If Not DrawMode Then
             Me.mnuDrawMode()
             Me.mnuDrawState.Checked = True
             tbbState.Checked = True
@@ -237,9 +237,9 @@ Partial Public Class frmDiagram
         Else
             If tbbState.Checked = True Then
                 Me.mnuDrawState.Checked = False
-                tbbstate.Checked = False
+                tbbState.Checked = False
                 Me.Allow = False
-                Me.AddFlow1.CandrawNode = False
+                Me.AddFlow1.CanDrawNode = False
                 mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
@@ -253,7 +253,7 @@ Partial Public Class frmDiagram
     End Sub
 
     Private Sub flow()
-        If Not Drawmode Then
+        If Not DrawMode Then
             Me.mnuDrawMode()
             Me.mnuDrawFlowDefault.Checked = True
             tbbFlow.Checked = True
@@ -263,7 +263,7 @@ Partial Public Class frmDiagram
                 Me.mnuDrawFlowDefault.Checked = False
                 tbbFlow.Checked = False
                 Me.Allow = False
-                Me.AddFlow1.CandrawLink = False
+                Me.AddFlow1.CanDrawLink = False
                 mnuDefaultMode.Checked = True
                 Me.DrawMode = False
             Else
@@ -276,7 +276,7 @@ Partial Public Class frmDiagram
         End If
     End Sub
     Private Sub transition()
-        If Not Drawmode Then
+        If Not DrawMode Then
             Me.mnuDrawMode()
             Me.mnuDrawTransition.Checked = True
             tbbTransition.Checked = True
@@ -300,7 +300,7 @@ Partial Public Class frmDiagram
     End Sub
 
     Private Sub splitmerge()
-        If Not Drawmode Then
+        If Not DrawMode Then
             Me.mnuDrawMode()
             Me.mnuDrawSplitMerge.Checked = True
             tbbSplitMerge.Checked = True
@@ -312,7 +312,7 @@ Partial Public Class frmDiagram
                 Me.Allow = False
                 Me.AddFlow1.CanDrawNode = False
                 mnuDefaultMode.Checked = True
-                Me.Drawmode = False
+                Me.DrawMode = False
             Else
                 Me.NoDrawElementsMNU()
                 mnuDrawSplitMerge.Checked = True
@@ -323,7 +323,7 @@ Partial Public Class frmDiagram
         End If
     End Sub
     Private Sub opcf()
-        If Not Drawmode Then
+        If Not DrawMode Then
             Me.mnuDrawMode()
             Me.mnuDrawopCF.Checked = True
             tbbopCF.Checked = True
@@ -347,7 +347,7 @@ Partial Public Class frmDiagram
     End Sub
 
     Private Sub opct()
-        If Not Drawmode Then
+        If Not DrawMode Then
             Me.mnuDrawMode()
             Me.mnuDrawopCT.Checked = True
             tbbopCT.Checked = True
@@ -436,8 +436,8 @@ Partial Public Class frmDiagram
         mnuDrawFlowDefault.Checked = False
         mnuDrawTransition.Checked = False
         mnuDrawSplitMerge.Checked = False
-        mnuDrawOpCF.Checked = False
-        mnuDrawOpCT.Checked = False
+        mnuDrawopCF.Checked = False
+        mnuDrawopCT.Checked = False
 
     End Sub
 
