@@ -33,6 +33,4 @@ Partial Public Class frmDiagram
         MyBase.Dispose(disposing)
     End Sub
 
-    'Required by the Windows Form Designer
-
 End Class
