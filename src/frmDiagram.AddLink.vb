@@ -32,7 +32,7 @@ Partial Public Class frmDiagram
             End If
 
             ' In "cd" any two HalfEllipse nodes are refused, not only the 17x17 ones tested above.
-            If DiaTypek = "cd" And e.Org.Shape.Style = ShapeStyle.HalfEllipse And e.Dst.Shape.Style = ShapeStyle.HalfEllipse Then ' En el area de clases no permite unir clases directamente
+            If DiaType = "cd" And e.Org.Shape.Style = ShapeStyle.HalfEllipse And e.Dst.Shape.Style = ShapeStyle.HalfEllipse Then ' En el area de clases no permite unir clases directamente
                 Exit Sub
             End If
 
@@ -415,7 +415,7 @@ Partial Public Class frmDiagram
                 ' In "sc", picking the first label removes the second from the selection. Picking
                 ' any other label always removes the first.
                 If ThisLink.Children.Item(0) Is AddFlow1.SelectedItem Then
-                    If DiaTypek = "sc" Then ThisLink.Children.Item(1).Selected = False
+                    If DiaType = "sc" Then ThisLink.Children.Item(1).Selected = False
                 Else
                     ThisLink.Children.Item(0).Selected = False
                 End If
@@ -434,7 +434,7 @@ Partial Public Class frmDiagram
             ' Only resizable HalfEllipse nodes in "cd" or "fd" that are not labels (ImageIndex above -5)
             ' get the 32x32 minimum and the grid snap.
             If myNode.Shape.Style = Lassalle.Flow.ShapeStyle.HalfEllipse And
-            (DiaTypek = "cd" Or DiaTypek = "fd") And
+            (DiaType = "cd" Or DiaType = "fd") And
              myNode.XSizeable And myNode.ImageIndex > -5 Then
                 ' Rect is a RectangleF structure, so the node changes only when the edited copy is
                 ' assigned back.
@@ -465,7 +465,7 @@ Partial Public Class frmDiagram
             End If
 
             If myNode.Shape.Style = Lassalle.Flow.ShapeStyle.HalfEllipse And
-                DiaTypek = "sc" And
+                DiaType = "sc" And
                  myNode.XSizeable And myNode.ImageIndex > -5 Then
                 ' Same rule for "sc" HalfEllipse nodes, with a minimum of 48 wide by 32 high.
                 Dim r As New RectangleF(myNode.Rect.Location, myNode.Rect.Size)

@@ -71,7 +71,7 @@ Partial Public Class frmDiagram
                         ' Only diagram types "cd" and "fd" count existing letters. Join points are
                         ' left out by their XSizeable = False. In any other type nothing matches,
                         ' so the proposed letter is always "a".
-                        If n.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And n.XSizeable = True And n.ImageIndex > -5 Then
+                        If n.Shape.Style = ShapeStyle.HalfEllipse And (DiaType = "cd" Or DiaType = "fd") And n.XSizeable = True And n.ImageIndex > -5 Then
                             If n.Text(0) = Chr(CharNumber) Then
                                 Libre = False
                                 Exit For
@@ -140,7 +140,7 @@ Partial Public Class frmDiagram
             Dim Item As Item
             ' In a context diagram any Rectangle node counts as the one allowed process. The click is
             ' refused before a number is chosen or a dialog opens.
-            If DiaTypek = "cd" Then
+            If DiaType = "cd" Then
                 For Each Item In AddFlow1.Items
                     If Not Item Is Nothing And TypeOf (Item) Is Node Then
                         Dim Node As Node = CType(Item, Node)
@@ -158,7 +158,7 @@ Partial Public Class frmDiagram
             ProcessNumber = 1
             ' A context diagram's single process is numbered 0. The number field is disabled below
             ' so the user cannot change it.
-            If DiaTypek = "cd" Then
+            If DiaType = "cd" Then
                 ProcessNumber = 0
             Else
                 Libre = True
@@ -188,12 +188,12 @@ Partial Public Class frmDiagram
             End If
 
             Dim Dlg As New dlgChangeNodeProp
-            If DiaTypek = "cd" Then Dlg.txtField1.Enabled = False
+            If DiaType = "cd" Then Dlg.txtField1.Enabled = False
             Dlg.txtField1.Text = ProcessNumber
             Dlg.ShowDialog(Me)
             If Dlg.DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim Nodo As Node
-                If DiaTypek = "cd" Then
+                If DiaType = "cd" Then
                     ' A context-diagram process is drawn larger (113 square) than a process in
                     ' other diagrams (81 by 97).
                     Nodo = AddFlow1.Nodes.Add(e.Location.X, e.Location.Y, 113, 113)
@@ -255,7 +255,7 @@ Partial Public Class frmDiagram
                 For Each itm In AddFlow1.Items
                     If TypeOf (itm) Is Node Then
                         Dim n As Node = CType(itm, Node)
-                        If n.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And n.XSizeable = True And n.ImageIndex > -5 Then
+                        If n.Shape.Style = ShapeStyle.HalfEllipse And DiaType = "sc" And n.XSizeable = True And n.ImageIndex > -5 Then
                             ' The numbering works like the process numbering: Val over the first
                             ' two characters. It only counts in diagram type "sc", and join points
                             ' are left out by their XSizeable = False.

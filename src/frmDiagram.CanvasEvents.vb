@@ -21,13 +21,13 @@ Partial Public Class frmDiagram
                     y = nd.Location.Y
                     wdt = AddFlow1.Grid.Size.Width
                     hgt = AddFlow1.Grid.Size.Height
-                    If (nd.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
+                    If (nd.Shape.Style = ShapeStyle.HalfEllipse And (DiaType = "cd" Or DiaType = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
                         nd.Location = New PointF(Int(x / wdt) * wdt, Int(y / hgt) * hgt)
                     End If
                     If (nd.Shape.Style = ShapeStyle.Rectangle) Then
                         nd.Location = New PointF(Int(x / wdt) * wdt, Int(y / hgt) * hgt)
                     End If
-                    If (nd.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
+                    If (nd.Shape.Style = ShapeStyle.HalfEllipse And DiaType = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
                         nd.Location = New PointF(Int(x / wdt) * wdt, Int(y / hgt) * hgt)
                     End If
                     If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5) Then
@@ -55,7 +55,7 @@ Partial Public Class frmDiagram
             e.Cancel.Cancel = True
             Exit Sub
         End If
-        If (DiaTypek = "cd") Then
+        If (DiaType = "cd") Then
             If e.Org.Shape.Style = ShapeStyle.HalfEllipse And e.Link.Dst.Shape.Style = ShapeStyle.HalfEllipse Then
                 e.Cancel.Cancel = True
                 Exit Sub
@@ -74,7 +74,7 @@ Partial Public Class frmDiagram
             e.Cancel.Cancel = True
             Exit Sub
         End If
-        If (DiaTypek = "cd") Then
+        If (DiaType = "cd") Then
             If e.Link.Org.Shape.Style = ShapeStyle.HalfEllipse And e.Dst.Shape.Style = ShapeStyle.HalfEllipse Then
                 e.Cancel.Cancel = True
                 Exit Sub
@@ -121,7 +121,7 @@ Partial Public Class frmDiagram
 
             ElseIf TypeOf (.SelectedItem) Is Node Then
                 nd = AddFlow1.SelectedItem
-                If (nd.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And (DiaType = "cd" Or DiaType = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
                     stbDiagram.Panels(0).Text = "Type of Element: External Entity"
                     mnuEntityStyle.Enabled = True
                     mnuProcessStyle.Enabled = False
@@ -156,7 +156,7 @@ Partial Public Class frmDiagram
                     End If
 
                 End If
-                If (nd.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And DiaType = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
                     stbDiagram.Panels(0).Text = "Type of Element: State"
                     mnuEntityStyle.Enabled = False
                     mnuProcessStyle.Enabled = False
@@ -204,7 +204,7 @@ Partial Public Class frmDiagram
 
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And (DiaTypek = "fd" Or DiaTypek = "cd")) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And (DiaType = "fd" Or DiaType = "cd")) Then
                     stbDiagram.Panels(0).Text = "Type of Element: Flow"
                     stbDiagram.Panels(1).Text = "Name: " & nd.Parent.Children(0).Text
 
@@ -225,7 +225,7 @@ Partial Public Class frmDiagram
                     nd.Parent.Selected = True
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And DiaTypek = "sc") Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And DiaType = "sc") Then
                     stbDiagram.Panels(0).Text = "Type of Element: Transition"
 
                     If e.Button = MouseButtons.Right Then
@@ -249,7 +249,7 @@ Partial Public Class frmDiagram
 
             ElseIf TypeOf (.SelectedItem) Is Link Then
                 li = AddFlow1.SelectedItem
-                If (DiaTypek = "fd" Or DiaTypek = "cd") Then
+                If (DiaType = "fd" Or DiaType = "cd") Then
                     stbDiagram.Panels(0).Text = "Type of Element: Flow"
                     stbDiagram.Panels(1).Text = "Name: " & li.Children(0).Text
 
@@ -271,7 +271,7 @@ Partial Public Class frmDiagram
                     li.Children(0).Selected = True
                 End If
 
-                If (DiaTypek = "sc") Then
+                If (DiaType = "sc") Then
                     stbDiagram.Panels(0).Text = "Type of Element: Transition"
                     If e.Button = MouseButtons.Right Then
                         cmnuMouseRightT.Show(Me, New Point(e.X, e.Y))
@@ -304,7 +304,7 @@ Partial Public Class frmDiagram
         With AddFlow1
             If TypeOf (.SelectedItem) Is Node Then
                 nd = AddFlow1.SelectedItem
-                If (nd.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And (DiaType = "cd" Or DiaType = "fd") And nd.XSizeable And nd.ImageIndex > -5) Then
                     mnuSpecificationE_Click(Nothing, Nothing)
                 End If
 
@@ -312,26 +312,26 @@ Partial Public Class frmDiagram
                     mnuSpecificationP_Click(Nothing, Nothing)
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And DiaType = "sc" And nd.XSizeable And nd.ImageIndex > -5) Then
                     mnuSpecificationS_Click(Nothing, Nothing)
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And (DiaTypek = "fd" Or DiaTypek = "cd")) Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And (DiaType = "fd" Or DiaType = "cd")) Then
                     AddFlow1.SelectedItem = nd.Parent
                     mnuSpecificationF_Click(Nothing, Nothing)
                 End If
 
-                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And DiaTypek = "sc") Then
+                If (nd.Shape.Style = ShapeStyle.HalfEllipse And nd.ImageIndex = -5 And DiaType = "sc") Then
                     AddFlow1.SelectedItem = nd.Parent
                     mnuSpecificationT_Click(Nothing, Nothing)
                 End If
             ElseIf TypeOf (.SelectedItem) Is Link Then
                 li = AddFlow1.SelectedItem
-                If (DiaTypek = "fd" Or DiaTypek = "cd") Then
+                If (DiaType = "fd" Or DiaType = "cd") Then
                     mnuSpecificationF_Click(Nothing, Nothing)
                 End If
 
-                If (DiaTypek = "sc") Then
+                If (DiaType = "sc") Then
                     mnuSpecificationT_Click(Nothing, Nothing)
                 End If
             End If

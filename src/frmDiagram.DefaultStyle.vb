@@ -20,7 +20,7 @@ Partial Public Class frmDiagram
 
     ''' <summary>
     ''' Resets every selected, selectable shape and connector to a fixed default look chosen by its
-    ''' shape and by DiaTypek. The values are written to the form-level fields dashstyle, drawwidth,
+    ''' shape and by DiaType. The values are written to the form-level fields dashstyle, drawwidth,
     ''' fillcolor, textcolor, fontname, bold and the rest before being applied, so after this runs
     ''' those fields hold the defaults of the last item styled. Any code that reads them as the
     ''' current user choice sees these values instead.
@@ -39,9 +39,9 @@ Partial Public Class frmDiagram
                 Node = CType(Item, Node)
                 ' The three node blocks are separate Ifs, not ElseIf, but at most one can match a
                 ' node. A Rectangle is not a HalfEllipse, and the two HalfEllipse blocks need
-                ' different DiaTypek values. And is used rather than AndAlso, so every operand is
+                ' different DiaType values. And is used rather than AndAlso, so every operand is
                 ' evaluated even when an earlier one is False.
-                If Node.Shape.Style = ShapeStyle.HalfEllipse And (DiaTypek = "cd" Or DiaTypek = "fd") And Node.XSizeable = True And Node.ImageIndex > -5 Then
+                If Node.Shape.Style = ShapeStyle.HalfEllipse And (DiaType = "cd" Or DiaType = "fd") And Node.XSizeable = True And Node.ImageIndex > -5 Then
                     ' shadowstyle is 1 in this block and 0 in the other two, so entities in fd and cd
                     ' diagrams are the only nodes here given a non-zero shadow style.
                     dashstyle = 0 : drawwidth = 1 : shadowstyle = 1 : fillcolor = -2894893
@@ -87,7 +87,7 @@ Partial Public Class frmDiagram
                     If bold = False And italic = True And strikeout = True And underline = True Then Node.Font = New Font(fontname, fontsize, FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                     If bold = True And italic = True And strikeout = True And underline = True Then Node.Font = New Font(fontname, fontsize, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline Or FontStyle.Strikeout)
                 End If
-                ' Rectangles are reset whatever DiaTypek is, unlike the two HalfEllipse blocks,
+                ' Rectangles are reset whatever DiaType is, unlike the two HalfEllipse blocks,
                 ' which depend on the diagram type.
                 If Node.Shape.Style = ShapeStyle.Rectangle Then
                     dashstyle = 0 : drawwidth = 1 : shadowstyle = 0 : fillcolor = -5570646
@@ -126,7 +126,7 @@ Partial Public Class frmDiagram
                 End If
                 ' The same HalfEllipse test as the fd and cd block, but for sc diagrams. Only fillcolor
                 ' and shadowstyle differ, and the templates updated are in group 3.
-                If Node.Shape.Style = ShapeStyle.HalfEllipse And DiaTypek = "sc" And Node.XSizeable = True And Node.ImageIndex > -5 Then
+                If Node.Shape.Style = ShapeStyle.HalfEllipse And DiaType = "sc" And Node.XSizeable = True And Node.ImageIndex > -5 Then
                     dashstyle = 0 : drawwidth = 1 : shadowstyle = 0 : fillcolor = -5581313
                     drawcolor = -16777216 : textcolor = -16777216 : shadowcolor = -8355712
                     fontname = "Arial" : fontsize = 9
@@ -168,7 +168,7 @@ Partial Public Class frmDiagram
                 Link = CType(Item, Link)
                 ' fd and cd links share one default set. Jump is 2 and rounded corners are on, and
                 ' only the first text child is restyled.
-                If DiaTypek = "fd" Or DiaTypek = "cd" Then
+                If DiaType = "fd" Or DiaType = "cd" Then
                     jump1 = 2 : roundedcorner = 1 : dashstyle = 0 : drawwidth = 1
                     drawcolor = -16777216 : textcolor = -16777216
                     fontname = "Arial" : fontsize = 9
@@ -203,7 +203,7 @@ Partial Public Class frmDiagram
                 End If
                 ' sc links use the same line defaults as fd and cd links, but both text children
                 ' are restyled, not just the first.
-                If DiaTypek = "sc" Then
+                If DiaType = "sc" Then
                     jump1 = 2 : roundedcorner = 1 : dashstyle = 0 : drawwidth = 1
                     drawcolor = -16777216 : textcolor = -16777216
                     fontname = "Arial" : fontsize = 9

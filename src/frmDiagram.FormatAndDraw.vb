@@ -179,7 +179,7 @@ Partial Public Class frmDiagram
     ''' </summary>
     Private Sub entity()
         If Not DrawMode Then
-            Me.mnuDrawMode()
+            Me.ToggleDrawMode()
             Me.mnuDrawEntity.Checked = True
             tbbEntity.Checked = True
             Me.Allow = True
@@ -207,7 +207,7 @@ Partial Public Class frmDiagram
 
     Private Sub process()
         If Not DrawMode Then
-            Me.mnuDrawMode()
+            Me.ToggleDrawMode()
             Me.mnuDrawProcess.Checked = True
             tbbProcess.Checked = True
             Me.Allow = True
@@ -230,7 +230,7 @@ Partial Public Class frmDiagram
     End Sub
     Private Sub state()
         If Not DrawMode Then
-            Me.mnuDrawMode()
+            Me.ToggleDrawMode()
             Me.mnuDrawState.Checked = True
             tbbState.Checked = True
             Me.Allow = True
@@ -254,7 +254,7 @@ Partial Public Class frmDiagram
 
     Private Sub flow()
         If Not DrawMode Then
-            Me.mnuDrawMode()
+            Me.ToggleDrawMode()
             Me.mnuDrawFlowDefault.Checked = True
             tbbFlow.Checked = True
             Me.Allow = True
@@ -277,7 +277,7 @@ Partial Public Class frmDiagram
     End Sub
     Private Sub transition()
         If Not DrawMode Then
-            Me.mnuDrawMode()
+            Me.ToggleDrawMode()
             Me.mnuDrawTransition.Checked = True
             tbbTransition.Checked = True
             Me.Allow = True
@@ -301,7 +301,7 @@ Partial Public Class frmDiagram
 
     Private Sub splitmerge()
         If Not DrawMode Then
-            Me.mnuDrawMode()
+            Me.ToggleDrawMode()
             Me.mnuDrawSplitMerge.Checked = True
             tbbSplitMerge.Checked = True
             Me.Allow = True
@@ -324,7 +324,7 @@ Partial Public Class frmDiagram
     End Sub
     Private Sub opcf()
         If Not DrawMode Then
-            Me.mnuDrawMode()
+            Me.ToggleDrawMode()
             Me.mnuDrawopCF.Checked = True
             tbbopCF.Checked = True
             Me.Allow = True
@@ -348,7 +348,7 @@ Partial Public Class frmDiagram
 
     Private Sub opct()
         If Not DrawMode Then
-            Me.mnuDrawMode()
+            Me.ToggleDrawMode()
             Me.mnuDrawopCT.Checked = True
             tbbopCT.Checked = True
             Me.Allow = True
@@ -402,7 +402,7 @@ Partial Public Class frmDiagram
     ''' Toggles drawing on or off. The tool handlers call it only while DrawMode is False, so from
     ''' them only the second branch runs.
     ''' </summary>
-    Private Sub mnuDrawMode()
+    Private Sub ToggleDrawMode()
         ' Leaving draw mode clears every tool check in both the menu and the toolbar and turns off
         ' node and link drawing together.
         If DrawMode Then

@@ -39,11 +39,11 @@ Partial Public Class frmDiagram
                 .Text = myParent.DType
             End With
 
-            ' Only "cd", "fd" and "sc" set DiaTypek. Any other DType leaves it empty, so the
+            ' Only "cd", "fd" and "sc" set DiaType. Any other DType leaves it empty, so the
             ' Select Case below hides no toolbar items and disables no menus.
-            If myParent.DType = "cd" Then DiaTypek = "cd"
-            If myParent.DType = "fd" Then DiaTypek = "fd"
-            If myParent.DType = "sc" Then DiaTypek = "sc"
+            If myParent.DType = "cd" Then DiaType = "cd"
+            If myParent.DType = "fd" Then DiaType = "fd"
+            If myParent.DType = "sc" Then DiaType = "sc"
 
             DiaName = myParent.DName
             Me.Text = DiaName
@@ -57,14 +57,14 @@ Partial Public Class frmDiagram
             LoadFile(myParent.DName)
 
             Dim itm As Item
-            ' The first NoShape node found supplies DiaTypek. A drawn node with NoShape style
+            ' The first NoShape node found supplies DiaType. A drawn node with NoShape style
             ' placed before the marker would be read as the type instead.
             For Each itm In AddFlow1.Items
                 If TypeOf itm Is Node Then
                     Dim nodoaux As Node
                     nodoaux = itm
                     If nodoaux.Shape.Style = ShapeStyle.NoShape Then
-                        DiaTypek = nodoaux.Text
+                        DiaType = nodoaux.Text
                         Exit For
                     End If
                 End If
@@ -135,7 +135,7 @@ Partial Public Class frmDiagram
         interior4.Add(New [Area](True, Color.Black, Alignment.SoftlyInside))
         AddFlow1.Interiors.Add(interior4)
 
-        Select Case DiaTypek
+        Select Case DiaType
             Case "cd"
                 tbbState.Visible = False
                 tbbTransition.Visible = False
@@ -485,7 +485,7 @@ Partial Public Class frmDiagram
 
         ' In a class diagram the first field cannot be edited here, but it is still written back
         ' unchanged on OK.
-        If DiaTypek = "cd" Then
+        If DiaType = "cd" Then
             dialogue.txtField1.Enabled = False
         End If
 

@@ -24,9 +24,9 @@ Partial Public Class frmDiagram
     Private Path As String
     Private ModelName As String
     ''' <summary>
-    ''' DiaTypek and DiaID are Public, so code outside this form can read and change them.
+    ''' DiaType and DiaID are Public, so code outside this form can read and change them.
     ''' </summary>
-    Public DiaTypek As String
+    Public DiaType As String
     Private DiaTypel As String
     Private DiaName As String
     Public DiaID As String

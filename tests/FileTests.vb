@@ -48,7 +48,7 @@ Public Class FileTests
 
         Dim opened As frmDiagram = OpenDiagram(main, PathOf("SaveTest"))
         Assert.NotSame(child, opened)
-        Assert.Equal("fd", opened.DiaTypek)
+        Assert.Equal("fd", opened.DiaType)
         Assert.False(opened.AddFlow1.IsChanged)
         Assert.False(opened.tbrMain.Items(11).Available)
         Assert.Equal(Describe(child.AddFlow1), Describe(opened.AddFlow1))

@@ -26,7 +26,7 @@ Public Class MainWindowTests
         Dim child As frmDiagram = NewDiagram(main, type, "Orders")
         Assert.Equal("Orders", child.Text)
         Assert.Same(main, child.MdiParent)
-        Assert.Equal(type, child.DiaTypek)
+        Assert.Equal(type, child.DiaType)
         For i As Integer = 11 To 18
             Assert.Equal(Array.IndexOf(tools, i) >= 0, child.tbrMain.Items(i).Available)
         Next
