@@ -42,9 +42,9 @@ Partial Public Class frmDiagram
                 ' different DiaType values. And is used rather than AndAlso, so every operand is
                 ' evaluated even when an earlier one is False.
                 If Node.Shape.Style = ShapeStyle.HalfEllipse And (DiaType = "cd" Or DiaType = "fd") And Node.XSizeable = True And Node.ImageIndex > -5 Then
-                    ' shadowstyle is 1 in this block and 0 in the other two, so entities in fd and cd
-                    ' diagrams are the only nodes here given a non-zero shadow style.
-                    dashstyle = 0 : drawwidth = 1 : shadowstyle = 1 : fillcolor = -2894893
+                    ' shadowstyle is RightBottom in this block and None in the other two, so entities in
+                    ' fd and cd diagrams are the only nodes here given a shadow.
+                    dashstyle = Drawing2D.DashStyle.Solid : drawwidth = 1 : shadowstyle = Lassalle.Flow.ShadowStyle.RightBottom : fillcolor = -2894893
                     ' Colours are packed ARGB Int32 values read by Color.FromArgb, with alpha in
                     ' the high byte, so negative numbers are opaque. For example, -16777216 is
                     ' &HFF000000: alpha 255, red 0, green 0, blue 0.
@@ -90,7 +90,7 @@ Partial Public Class frmDiagram
                 ' Rectangles are reset whatever DiaType is, unlike the two HalfEllipse blocks,
                 ' which depend on the diagram type.
                 If Node.Shape.Style = ShapeStyle.Rectangle Then
-                    dashstyle = 0 : drawwidth = 1 : shadowstyle = 0 : fillcolor = -5570646
+                    dashstyle = Drawing2D.DashStyle.Solid : drawwidth = 1 : shadowstyle = Lassalle.Flow.ShadowStyle.None : fillcolor = -5570646
                     drawcolor = -16777216 : textcolor = -16777216 : shadowcolor = -8355712
                     fontname = "Arial" : fontsize = 9
                     bold = False : italic = False : strikeout = False : underline = False
@@ -127,7 +127,7 @@ Partial Public Class frmDiagram
                 ' The same HalfEllipse test as the fd and cd block, but for sc diagrams. Only fillcolor
                 ' and shadowstyle differ, and the templates updated are in group 3.
                 If Node.Shape.Style = ShapeStyle.HalfEllipse And DiaType = "sc" And Node.XSizeable = True And Node.ImageIndex > -5 Then
-                    dashstyle = 0 : drawwidth = 1 : shadowstyle = 0 : fillcolor = -5581313
+                    dashstyle = Drawing2D.DashStyle.Solid : drawwidth = 1 : shadowstyle = Lassalle.Flow.ShadowStyle.None : fillcolor = -5581313
                     drawcolor = -16777216 : textcolor = -16777216 : shadowcolor = -8355712
                     fontname = "Arial" : fontsize = 9
                     bold = False : italic = False : strikeout = False : underline = False
@@ -169,7 +169,7 @@ Partial Public Class frmDiagram
                 ' fd and cd links share one default set. Jump is 2 and rounded corners are on, and
                 ' only the first text child is restyled.
                 If DiaType = "fd" Or DiaType = "cd" Then
-                    jump1 = 2 : roundedcorner = 1 : dashstyle = 0 : drawwidth = 1
+                    jump1 = 2 : roundedcorner = 1 : dashstyle = Drawing2D.DashStyle.Solid : drawwidth = 1
                     drawcolor = -16777216 : textcolor = -16777216
                     fontname = "Arial" : fontsize = 9
                     bold = False : italic = False : strikeout = False : underline = False
@@ -204,7 +204,7 @@ Partial Public Class frmDiagram
                 ' sc links use the same line defaults as fd and cd links, but both text children
                 ' are restyled, not just the first.
                 If DiaType = "sc" Then
-                    jump1 = 2 : roundedcorner = 1 : dashstyle = 0 : drawwidth = 1
+                    jump1 = 2 : roundedcorner = 1 : dashstyle = Drawing2D.DashStyle.Solid : drawwidth = 1
                     drawcolor = -16777216 : textcolor = -16777216
                     fontname = "Arial" : fontsize = 9
                     bold = False : italic = False : strikeout = False : underline = False
